@@ -266,6 +266,102 @@ Partial Module Dramelio
 
     End Sub ' End of showSample
 
+    ''' <summary>
+    ''' Fills the plate grid in the View menu's modes: 0 Name, 1 Name2 (lay out), 2 Dilution, 3 OD,
+    ''' 4 concentration in well, 5 concentration undiluted. Modes 3 to 5 shade each well by its OD
+    ''' as showSample does, with excluded wells in grey text.
+    ''' </summary>
+    Public Sub showPlate(ByVal mode As Integer)
+        mainResType = mode
+        For i As Integer = 0 To 95
+            With FormMain.DataGridView1.Rows(i \ 12).Cells(i Mod 12)
+                Select Case mode
+                    Case 0
+                        .Value = TheWells(i).Name
+                    Case 1
+                        .Value = TheWells(i).Name2
+                    Case 2
+                        .Value = TheWells(i).Dilution
+                    Case 3
+                        .Value = TheWells(i).OD
+                    Case 4
+                        .Value = ConcToText(TheWells(i).Concentration)
+                    Case 5
+                        If TheWells(i).Concentration > 0 Then
+                            .Value = ConcToText(TheWells(i).Concentration * TheWells(i).Dilution)
+                        Else
+                            .Value = ConcToText(TheWells(i).Concentration)
+                        End If
+                End Select
+                If mode >= 3 Then
+                    .Style.BackColor = Color.FromArgb(255, 255, OD2RGB(TheWells(i).OD, maxPlate, minPlate))
+                    .Style.ForeColor = If(TheWells(i).Included, Color.Black, Color.Gray)
+                Else
+                    .Style.BackColor = Color.White
+                    .Style.ForeColor = Color.Black
+                End If
+            End With
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Shows the blank wells in FormBlankSel and the blank's statistics, then refits, since the
+    ''' blank is the curve's minimum, and refreshes the views.
+    ''' </summary>
+    Public Sub ShowBlankStats()
+        Dim n As Integer
+        getBlank()
+        For n = 1 To 24
+            Dim tb As Control = FormBlankSel.Controls.Find("TextBox" & n, True)(0)
+            Dim cb As CheckBox = FormBlankSel.Controls.Find("CheckBox" & n, True)(0)
+            tb.Visible = n <= BlankC.nReps * BlankC.nWells
+            cb.Visible = tb.Visible
+            If tb.Visible Then
+                tb.Text = CStr(TheWells(BlankC.Locations(n - 1)).OD)
+                cb.Checked = TheWells(BlankC.Locations(n - 1)).Included
+                tb.ForeColor = If(cb.Checked, Color.Black, Color.Gray)
+            End If
+        Next
+        FormBlankSel.TextBox25.Text = numValidBlanks
+        FormBlankSel.TextBox26.Text = blankValue
+        FormBlankSel.TextBox27.Text = Math.Round(blankCV * 100, 2)
+        FormBlankSel.TextBox27.ForeColor = If(blankCV > CVcutOff, Color.Red, Color.Black)
+
+        CurveFit.FitFPL()
+        ShowStdStats()
+        showPlate(mainResType)
+        showSample(sampResNum)
+    End Sub
+
+    ''' <summary>
+    ''' Fills FormMain's Standard Statistics, FormStdSel's well boxes (laid out as FormSampleSel's
+    ''' grid: box I + (J - 1) * 12 is dilution I of replicate J) and the standard's chart.
+    ''' </summary>
+    Public Sub ShowStdStats()
+        FormMain.TextBoxStdRsq.Text = Math.Round(TheRegression(numIt).Rsquare, 4)
+        FormMain.TextBoxStdMSqx1k.Text = Math.Round(TheRegression(numIt).MeanSq * 1000, 3)
+        FormMain.TextBoxStdBackC.Text = ConcToText(Math.Round(TheStdRes.ConcUndil, 3))
+        FormMain.TextBoxStdNrWells.Text = numValidStd
+        FormMain.TextBoxLowCutOD.Text = Math.Round(blankValue * lowTol, 3)
+        FormMain.TextBoxHiCutOD.Text = Math.Round(TheRegression(numIt).maxOD * hiTol, 3)
+
+        For I As Integer = 1 To 12
+            For J As Integer = 1 To 4
+                Dim tb As Control = FormStdSel.Controls.Find("TextBox" & (I + (J - 1) * 12), True)(0)
+                Dim cb As CheckBox = FormStdSel.Controls.Find("CheckBox" & (I + (J - 1) * 12), True)(0)
+                tb.Visible = I <= StdC.nWells And J <= StdC.nReps
+                cb.Visible = tb.Visible
+                If tb.Visible Then
+                    tb.Text = CStr(TheWells(StdC.Locations(I - 1 + (J - 1) * StdC.nWells)).OD)
+                    cb.Checked = TheWells(StdC.Locations(I - 1 + (J - 1) * StdC.nWells)).Included
+                    tb.ForeColor = If(cb.Checked, Color.Black, Color.Gray)
+                End If
+            Next
+        Next
+        plotStandard()
+        FormStdSel.Chart1.Invalidate()
+    End Sub
+
 
     ''' <summary>
     ''' The write order here is the file format. OpenResFile reads the same fields in the same
@@ -376,6 +472,19 @@ Partial Module Dramelio
             b.Close()
         End If
     End Sub ' Sub Save ReS
+
+    Public Sub saveToExcelFile()
+        If Not ODRead Then
+            MsgBox("No Results to Save" + Chr(13) + Chr(10) + "Open OD Data First")
+            Exit Sub
+        End If
+        FormMain.SaveFileDialog1.Title = "Save Excel Results"
+        FormMain.SaveFileDialog1.Filter = "Excel File|*.xlsx"
+        FormMain.SaveFileDialog1.FileName = StripExtension(StripFileName(ODOpen, False)) + ".xlsx"
+        If FormMain.SaveFileDialog1.ShowDialog = DialogResult.OK Then
+            SaveXLSResultsBatch(FormMain.SaveFileDialog1.FileName)
+        End If
+    End Sub
 
 
     Public Sub OpenResFile()

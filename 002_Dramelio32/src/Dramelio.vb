@@ -3,6 +3,56 @@ Imports System.IO
 Partial Module Dramelio
     Public Const Version As String = "DRAMELIO 3.2"
 
+    ''' <summary>
+    ''' One dilution series, as in the lay-out designer: Locations holds nReps runs of nWells wells.
+    ''' </summary>
+    Public Structure ASample
+        Dim nReps As Integer
+        Dim nWells As Integer
+        Dim Locations() As Integer
+        Dim Dilution1 As Long
+        Dim DilutionFactor As Single
+    End Structure
+    Public Structure AWell
+        Dim Name As String
+        Dim Name2 As String
+        Dim OD As Double
+        Dim Concentration As Double
+        Dim Dilution As Long
+        Dim Included As Boolean
+    End Structure
+    Public Structure AStandard
+        Dim OD As Double
+        Dim Concentration As Double
+        Dim Dilution As Double
+        Dim Included As Boolean
+    End Structure
+    Public Structure ARegression
+        Dim Rsquare As Double
+        Dim MeanSq As Double
+        Dim maxOD As Double
+        Dim Slope As Double
+        Dim IC50 As Double
+    End Structure
+    ''' <summary>
+    ''' Results of one sample (or the standard), per dilution and undiluted.
+    ''' </summary>
+    Public Structure ASampleRes
+        Dim Name As String
+        Dim ODMean() As Double
+        Dim ODCV() As Double
+        Dim ConcMean() As Double
+        Dim ConcCV() As Double
+        Dim RowGoes() As Boolean
+        Dim nValidWells As Integer
+        Dim ConcUndil As Double
+        Dim ConcUndilCV As Double
+        Dim ConcUndilW As Double
+        Dim ConcUndilWCV As Double
+        Dim minObs As Double
+        Dim maxObs As Double
+    End Structure
+
     Public ConcStdUndil, maxPlate, minPlate, lowTol, hiTol, CVcutOff As Single
 
     Public TheStandard(49) As AStandard
@@ -607,6 +657,98 @@ Partial Module Dramelio
                 Next
             Next
         Next
+    End Sub
+
+    Public Sub getSampleResults()
+        For s As Integer = 0 To numSamples - 1
+            getResults(SampleC(s), TheSamRes(s))
+        Next
+    End Sub
+
+    Public Sub getStdResults()
+        getResults(StdC, TheStdRes)
+        ' The undiluted standard as back-calculated from every included standard well.
+        TheStdRes.ConcUndil = StdBackCalcConc()
+    End Sub
+
+    ''' <summary>
+    ''' Turns a series' wells into results. Per dilution, over the included replicate wells: mean OD
+    ''' and CV, and the mean and CV of Concentration * Dilution (the undiluted estimate) over those
+    ''' with a concentration above 0. Where none has one, ConcMean is -1 when all the row's wells
+    ''' are below the curve, -2 when all are above it, else 0. The undiluted result is the mean of
+    ''' the rows that go, plain and weighted by OdWeight, with the same codes when none goes.
+    ''' </summary>
+    Private Sub getResults(ByVal Sam As ASample, ByRef Res As ASampleRes)
+        Dim i, r As Integer
+        Dim code As Double
+        Dim od As New List(Of Double)
+        Dim conc As New List(Of Double)
+        Dim w As New List(Of Double)
+        Dim rowConc As New List(Of Double)
+        ReDim Res.ODMean(11), Res.ODCV(11), Res.ConcMean(11), Res.ConcCV(11), Res.RowGoes(11)
+        Res.nValidWells = 0
+        Res.minObs = Double.MaxValue
+        Res.maxObs = 0
+        For i = 0 To Sam.nWells - 1
+            od.Clear()
+            conc.Clear()
+            For r = 0 To Sam.nReps - 1
+                With TheWells(Sam.Locations(i + r * Sam.nWells))
+                    If .Included Then
+                        od.Add(.OD)
+                        If .Concentration > 0 Then conc.Add(.Concentration * .Dilution)
+                        Res.minObs = Math.Min(Res.minObs, .OD)
+                        Res.maxObs = Math.Max(Res.maxObs, .OD)
+                    End If
+                    If r = 0 Then code = .Concentration
+                    If .Concentration <> code Then code = 0
+                End With
+            Next
+            Res.nValidWells += od.Count
+            MeanCV(od, Nothing, Res.ODMean(i), Res.ODCV(i))
+            If conc.Count > 0 Then
+                MeanCV(conc, Nothing, Res.ConcMean(i), Res.ConcCV(i))
+            ElseIf code = -1 Or code = -2 Then
+                Res.ConcMean(i) = code
+            End If
+            Res.RowGoes(i) = Res.ConcMean(i) > 0
+            If Res.RowGoes(i) Then
+                rowConc.Add(Res.ConcMean(i))
+                w.Add(OdWeight(Res.ODMean(i), TheRegression(numIt).maxOD, blankValue, TheRegression(numIt).Slope, TheRegression(numIt).IC50, 3))
+            End If
+        Next
+        If Res.nValidWells = 0 Then Res.minObs = 0
+
+        MeanCV(rowConc, Nothing, Res.ConcUndil, Res.ConcUndilCV)
+        MeanCV(rowConc, w, Res.ConcUndilW, Res.ConcUndilWCV)
+        If rowConc.Count = 0 Then
+            For i = 0 To Sam.nWells - 1
+                If i = 0 Then code = Res.ConcMean(0)
+                If Res.ConcMean(i) <> code Then code = 0
+            Next
+            Res.ConcUndil = code
+            Res.ConcUndilW = code
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Mean and CV (population SD / mean) of values, weighted where weights is given; 0 and 0 for
+    ''' no values.
+    ''' </summary>
+    Private Sub MeanCV(ByVal values As List(Of Double), ByVal weights As List(Of Double), ByRef Mean As Double, ByRef CV As Double)
+        Dim sw, sd As Double
+        Mean = 0
+        CV = 0
+        If values.Count = 0 Then Exit Sub
+        For i As Integer = 0 To values.Count - 1
+            Mean += values(i) * If(weights Is Nothing, 1, weights(i))
+            sw += If(weights Is Nothing, 1, weights(i))
+        Next
+        Mean /= sw
+        For i As Integer = 0 To values.Count - 1
+            sd += (values(i) - Mean) ^ 2 * If(weights Is Nothing, 1, weights(i))
+        Next
+        CV = Math.Sqrt(sd / sw) / Mean
     End Sub
 
 End Module

@@ -9,7 +9,7 @@ Partial Public Class FormSampleSel
     Friend WithEvents TextBox128 As TextBox
     Friend WithEvents TextBox127 As TextBox
 
-    Private Sub FormSampleSel_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub FormSampleSel_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         showSample(sampResNum)
     End Sub
 

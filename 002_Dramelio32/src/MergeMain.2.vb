@@ -299,4 +299,83 @@ Partial Module MergeMain
     End Sub
 
 
+    ''' <summary>
+    ''' Writes the analysis now loaded to a new workbook: a "Samples" sheet with the files, blank,
+    ''' curve and one row per sample, and a "Plate" sheet with the well names, ODs and
+    ''' concentrations in well, each as an 8 x 12 block under its heading.
+    ''' </summary>
+    Public Sub SaveXLSResultsBatch(ByVal FileName As String)
+        Dim xlapp As Object
+        Dim wb As Object
+        Dim sht As Object
+        Dim Sample, b, i As Integer
+        Dim Headings() As String = {"Sample #", "Name", "Conc", "CV", "Conc W", "CV W", "# Incl.", "Min OD Obs.", "Max OD Obs."}
+        Dim Labels() As String = {"Lay Out File", "OD Data File", "Sample Names File", "Blank", "Blank CV", "Max OD", "Slope", "IC50", "Rsquare"}
+        Dim Blocks() As String = {"Names", "OD", "Concentration in Well"}
+        Dim Values() As Object = {FormatOpen, ODOpen, NamesOpen, blankValue, blankCV, TheRegression(numIt).maxOD, TheRegression(numIt).Slope, TheRegression(numIt).IC50, TheRegression(numIt).Rsquare}
+
+        xlapp = CreateObject("Excel.Application")
+        xlapp.DisplayAlerts = False
+        wb = xlapp.Workbooks.Add(Reflection.Missing.Value)
+        sht = wb.Sheets("Sheet1")
+        sht.Name = "Samples"
+        For i = 1 To Labels.Length
+            sht.Cells(i, 1) = Labels(i - 1)
+            sht.Cells(i, 2) = Values(i - 1)
+        Next i
+        For i = 1 To Headings.Length
+            sht.Cells(11, i) = Headings(i - 1)
+        Next i
+        For Sample = 1 To numSamples
+            sht.Cells(11 + Sample, 1) = Sample
+            sht.Cells(11 + Sample, 2) = TheSamRes(Sample - 1).Name
+            sht.Cells(11 + Sample, 3) = ConcToText(TheSamRes(Sample - 1).ConcUndil)
+            sht.Cells(11 + Sample, 4) = TheSamRes(Sample - 1).ConcUndilCV
+            sht.Cells(11 + Sample, 5) = ConcToText(TheSamRes(Sample - 1).ConcUndilW)
+            sht.Cells(11 + Sample, 6) = TheSamRes(Sample - 1).ConcUndilWCV
+            sht.Cells(11 + Sample, 7) = TheSamRes(Sample - 1).nValidWells
+            sht.Cells(11 + Sample, 8) = TheSamRes(Sample - 1).minObs
+            sht.Cells(11 + Sample, 9) = TheSamRes(Sample - 1).maxObs
+        Next Sample
+
+        sht = wb.Sheets("Sheet2")
+        sht.Name = "Plate"
+        ' Three blocks of 11 rows: heading, column numbers, then rows A to H.
+        For b = 0 To 2
+            sht.Cells(1 + b * 11, 1) = Blocks(b)
+            For i = 1 To 12
+                sht.Cells(2 + b * 11, 1 + i) = i
+            Next i
+            For i = 0 To 95
+                If i Mod 12 = 0 Then sht.Cells(3 + b * 11 + i \ 12, 1) = Chr(65 + i \ 12)
+                Select Case b
+                    Case 0
+                        sht.Cells(3 + b * 11 + i \ 12, 2 + i Mod 12) = TheWells(i).Name
+                    Case 1
+                        sht.Cells(3 + b * 11 + i \ 12, 2 + i Mod 12) = TheWells(i).OD
+                    Case 2
+                        sht.Cells(3 + b * 11 + i \ 12, 2 + i Mod 12) = ConcToText(TheWells(i).Concentration)
+                End Select
+            Next i
+        Next b
+
+        wb.SaveAs(FileName)
+        wb.Close()
+        xlapp.Quit()
+        releaseObject(xlapp)
+        releaseObject(wb)
+    End Sub
+
+    Private Sub releaseObject(ByVal obj As Object)
+        Try
+            'release the COM object
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(obj)
+            obj = Nothing
+        Catch ex As Exception
+            obj = Nothing
+        Finally
+            GC.Collect()
+        End Try
+    End Sub
+
 End Module
