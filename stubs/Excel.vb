@@ -50,9 +50,9 @@ Public Class ExcelWorkbook
                     Dim line As New DocumentFormat.OpenXml.Spreadsheet.Row() With {.RowIndex = CUInt(row.Key)}
                     For Each cell In row.Value
                         Dim c As New DocumentFormat.OpenXml.Spreadsheet.Cell() With {.CellReference = ColumnName(cell.Key) & row.Key}
-                        If TypeOf cell.Value.Value Is String Then
+                        If TypeOf cell.Value.Value Is String Or TypeOf cell.Value.Value Is Char Then
                             c.DataType = DocumentFormat.OpenXml.Spreadsheet.CellValues.InlineString
-                            c.InlineString = New DocumentFormat.OpenXml.Spreadsheet.InlineString(New DocumentFormat.OpenXml.Spreadsheet.Text(cell.Value.Value))
+                            c.InlineString = New DocumentFormat.OpenXml.Spreadsheet.InlineString(New DocumentFormat.OpenXml.Spreadsheet.Text(CStr(cell.Value.Value)))
                         ElseIf cell.Value.Value IsNot Nothing Then
                             c.CellValue = New DocumentFormat.OpenXml.Spreadsheet.CellValue(CDbl(cell.Value.Value).ToString("R", Globalization.CultureInfo.InvariantCulture))
                         End If
