@@ -312,15 +312,7 @@ Partial Module Dramelio
         Dim n As Integer
         getBlank()
         For n = 1 To 24
-            Dim tb As Control = FormBlankSel.Controls.Find("TextBox" & n, True)(0)
-            Dim cb As CheckBox = FormBlankSel.Controls.Find("CheckBox" & n, True)(0)
-            tb.Visible = n <= BlankC.nReps * BlankC.nWells
-            cb.Visible = tb.Visible
-            If tb.Visible Then
-                tb.Text = CStr(TheWells(BlankC.Locations(n - 1)).OD)
-                cb.Checked = TheWells(BlankC.Locations(n - 1)).Included
-                tb.ForeColor = If(cb.Checked, Color.Black, Color.Gray)
-            End If
+            ShowWellBox(FormBlankSel, n, If(n <= BlankC.nReps * BlankC.nWells, BlankC.Locations(n - 1), -1))
         Next
         FormBlankSel.TextBox25.Text = numValidBlanks
         FormBlankSel.TextBox26.Text = blankValue
@@ -347,19 +339,27 @@ Partial Module Dramelio
 
         For I As Integer = 1 To 12
             For J As Integer = 1 To 4
-                Dim tb As Control = FormStdSel.Controls.Find("TextBox" & (I + (J - 1) * 12), True)(0)
-                Dim cb As CheckBox = FormStdSel.Controls.Find("CheckBox" & (I + (J - 1) * 12), True)(0)
-                tb.Visible = I <= StdC.nWells And J <= StdC.nReps
-                cb.Visible = tb.Visible
-                If tb.Visible Then
-                    tb.Text = CStr(TheWells(StdC.Locations(I - 1 + (J - 1) * StdC.nWells)).OD)
-                    cb.Checked = TheWells(StdC.Locations(I - 1 + (J - 1) * StdC.nWells)).Included
-                    tb.ForeColor = If(cb.Checked, Color.Black, Color.Gray)
-                End If
+                ShowWellBox(FormStdSel, I + (J - 1) * 12, If(I <= StdC.nWells And J <= StdC.nReps, StdC.Locations(I - 1 + (J - 1) * StdC.nWells), -1))
             Next
         Next
         plotStandard()
         FormStdSel.Chart1.Invalidate()
+    End Sub
+
+    ''' <summary>
+    ''' Shows well Loc in a selection window's TextBoxN and CheckBoxN: its OD, checked and in black
+    ''' where it is included, else grey. Loc -1 hides the pair.
+    ''' </summary>
+    Private Sub ShowWellBox(ByVal Win As Form, ByVal N As Integer, ByVal Loc As Integer)
+        Dim tb As Control = Win.Controls.Find("TextBox" & N, True)(0)
+        Dim cb As CheckBox = Win.Controls.Find("CheckBox" & N, True)(0)
+        tb.Visible = Loc >= 0
+        cb.Visible = Loc >= 0
+        If Loc >= 0 Then
+            tb.Text = CStr(TheWells(Loc).OD)
+            cb.Checked = TheWells(Loc).Included
+            tb.ForeColor = If(cb.Checked, Color.Black, Color.Gray)
+        End If
     End Sub
 
 
