@@ -6,6 +6,7 @@
 Public Module Ui
     Public ReadOnly Messages As New List(Of String)
     Public ReadOnly DialogTitles As New List(Of String)
+    Public ReadOnly Folders As New List(Of String)
 
     Public Sub Run(ByVal action As Action, ByVal ParamArray files() As String)
         Dim queue As New Queue(Of String)(files)
@@ -56,6 +57,7 @@ Public Module Ui
     Public Function NewFolder() As String
         NewFolder = Path.Combine(Path.GetTempPath(), "plate-tests-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(NewFolder)
+        Folders.Add(NewFolder)
     End Function
 
     Private Function Buttons(ByVal f As Control) As List(Of Button)
@@ -71,3 +73,16 @@ Public Module Ui
         Return found
     End Function
 End Module
+
+''' <summary>
+''' Removes the tests' folders once every test of the assembly has run.
+''' </summary>
+<SetUpFixture>
+Public Class TestFolders
+    <OneTimeTearDown>
+    Public Sub Remove()
+        For Each Folder In Ui.Folders
+            Directory.Delete(Folder, True)
+        Next
+    End Sub
+End Class
