@@ -9,7 +9,7 @@ Module CurveFit
     Public Sub FitFPL()
         Dim i, k, tries As Integer
         Dim p(2), trial(2), jtj(2, 2), jtr(2), lhs(2, 2), rhs(2) As Double
-        Dim lambda, ss, ssNew, halfOD, best As Double
+        Dim lambda, ss, ssNew, halfOD, best, tot As Double
 
         getBlank()
         getStandard()
@@ -34,7 +34,8 @@ Module CurveFit
         Next
 
         ss = SumOfSquares(p)
-        StoreRegression(0, p, ss)
+        tot = TotalSumOfSquares()
+        StoreRegression(0, p, ss, tot)
         lambda = 0.001
         k = 0
         Do While k < 201 And ss > 0
@@ -59,7 +60,7 @@ Module CurveFit
             lambda = Math.Max(lambda / 10, 0.0000000001)
             Array.Copy(trial, p, 3)
             k += 1
-            StoreRegression(k, p, ssNew)
+            StoreRegression(k, p, ssNew, tot)
             If (ss - ssNew) / ss < 0.00000001 Then Exit Do
             ss = ssNew
         Loop
@@ -145,14 +146,21 @@ Module CurveFit
         Next
     End Sub
 
-    Private Sub StoreRegression(ByVal k As Integer, ByVal p() As Double, ByVal ss As Double)
-        Dim mean, tot As Double
+    ''' <summary>
+    ''' Sum of squares of the included standards' ODs about their mean, for R square.
+    ''' </summary>
+    Private Function TotalSumOfSquares() As Double
+        Dim mean As Double
         For i As Integer = 0 To StdC.nReps * StdC.nWells - 1
             If TheStandard(i).Included Then mean += TheStandard(i).OD / numValidStd
         Next
+        TotalSumOfSquares = 0
         For i As Integer = 0 To StdC.nReps * StdC.nWells - 1
-            If TheStandard(i).Included Then tot += (TheStandard(i).OD - mean) ^ 2
+            If TheStandard(i).Included Then TotalSumOfSquares += (TheStandard(i).OD - mean) ^ 2
         Next
+    End Function
+
+    Private Sub StoreRegression(ByVal k As Integer, ByVal p() As Double, ByVal ss As Double, ByVal tot As Double)
         TheRegression(k).maxOD = p(0)
         TheRegression(k).Slope = p(1)
         TheRegression(k).IC50 = Math.Exp(p(2))
