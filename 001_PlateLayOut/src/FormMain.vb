@@ -10,14 +10,13 @@ Public Class FormMain
 
         ReDim BlankC.Locations(23)
 
-        'Add 7 Rows to table
-        DataGridView1.Rows.Add(7)
+        'Add 8 Rows to table
+        DataGridView1.Rows.Add(8)
 
         'Initialise all Datagrid locations to empty text
         For i = 0 To 8 * 12 - 1
-            ' Row index runs 0 to 7. Rows.Add(7) adds seven rows, and the grid's new-row entry,
-            ' kept by the default AllowUserToAddRows, is the eighth. For example, i = 30 gives row
-            ' 2, column 6.
+            ' Row index runs 0 to 7 over the eight rows added above. For example, i = 30 gives
+            ' row 2, column 6.
             idxRow = i \ 12
             idxCol = i Mod 12
             DataGridView1.Rows(idxRow).Cells(idxCol).Value = ""
@@ -427,24 +426,7 @@ Public Class FormMain
         ' between neighbours usable for the adjacency check.
         Array.Sort(WellListDataGrid, 0, nWellsDataGrid)
 
-        LocStr = ""
-
-        ' A selection beyond the chosen replicate count is refused. Otherwise the replicate
-        ' counter of an existing standard is raised here, before the wells are checked, and the
-        ' length-mismatch branch below lowers it again.
-        If StdC.nReps = nRepsLocal Then
-
-            MessageBox.Show("Standard replicates are all defined", "Warning")
-            Exit Sub
-
-        ElseIf StdDef And (StdC.nReps < nRepsLocal) Then
-
-            StdC.nReps = 1 + StdC.nReps
-
-        End If
-        
-        'Define Array For Standards
-
+        ' The whole selection is checked before any of the standard's state changes.
         For i = 0 To nWellsDataGrid - 1
 
             ' Define direction
@@ -466,6 +448,28 @@ Public Class FormMain
                     Exit Sub
                 End If
             End If
+
+        Next
+
+        LocStr = ""
+
+        ' A selection beyond the chosen replicate count is refused. Otherwise the replicate
+        ' counter of an existing standard is raised here, and the length-mismatch branch below
+        ' lowers it again.
+        If StdC.nReps = nRepsLocal Then
+
+            MessageBox.Show("Standard replicates are all defined", "Warning")
+            Exit Sub
+
+        ElseIf StdDef And (StdC.nReps < nRepsLocal) Then
+
+            StdC.nReps = 1 + StdC.nReps
+
+        End If
+        
+        'Define Array For Standards
+
+        For i = 0 To nWellsDataGrid - 1
 
             ' First replicate only: this fixes the well count that every later replicate must
             ' match and copies dilution and concentration from the text boxes. Later edits reach
@@ -551,27 +555,7 @@ Public Class FormMain
         ' indices.
         Array.Sort(WellListDataGrid, 0, nWellsDataGrid)
 
-        'Increment number of samples if needed
-        If numSamples = 0 Then numSamples = numSamples + 1
-
-        LocStr = ""
-
-        ' When the current sample already holds the selected replicate count, this selection
-        ' starts the next sample.
-        If SampleC(numSamples - 1).nReps = sRep Then
-            numSamples = numSamples + 1
-            SampleDef(numSamples - 1) = True
-        End If
-
-        ' Adds a replicate to a sample that is still short of sRep. It is raised before the
-        ' checks, and the length-mismatch branch lowers it again.
-        If (SampleDef(numSamples - 1)) And (SampleC(numSamples - 1).nReps < sRep) Then
-            SampleC(numSamples - 1).nReps = 1 + SampleC(numSamples - 1).nReps
-
-        End If
-
-        'Define Array For Samples
-
+        ' As in defStandard, the whole selection is checked before the counters change.
         For i = 0 To nWellsDataGrid - 1
             ' Define wells are in same row or same column
 
@@ -591,6 +575,30 @@ Public Class FormMain
                 End If
             End If
 
+        Next
+
+        'Increment number of samples if needed
+        If numSamples = 0 Then numSamples = numSamples + 1
+
+        LocStr = ""
+
+        ' When the current sample already holds the selected replicate count, this selection
+        ' starts the next sample.
+        If SampleC(numSamples - 1).nReps = sRep Then
+            numSamples = numSamples + 1
+            SampleDef(numSamples - 1) = True
+        End If
+
+        ' Adds a replicate to a sample that is still short of sRep. The length-mismatch branch
+        ' below lowers it again.
+        If (SampleDef(numSamples - 1)) And (SampleC(numSamples - 1).nReps < sRep) Then
+            SampleC(numSamples - 1).nReps = 1 + SampleC(numSamples - 1).nReps
+
+        End If
+
+        'Define Array For Samples
+
+        For i = 0 To nWellsDataGrid - 1
             ' Dilutions are copied from the sample boxes only when a sample gets its first
             ' replicate. Later edits to the boxes affect only samples started afterwards.
             If SampleC(numSamples - 1).nWells = 0 Then
@@ -714,9 +722,8 @@ Public Class FormMain
 
             ListBoxStdReplics.SelectedIndex = StdC.nReps - 1
 
-            ' Sized to exactly replicates * wells, unlike the 49-slot buffer defStandard uses.
-            ' Zero replicates or wells gives an empty array.
-            ReDim StdC.Locations((StdC.nReps * StdC.nWells) - 1)
+            ' Sized as the define routines size them, so that more wells can be added after Open.
+            ReDim StdC.Locations(4 * 12)
 
             For i As Integer = 1 To StdC.nReps
                 For j As Integer = 1 To StdC.nWells
@@ -729,7 +736,7 @@ Public Class FormMain
             BlankC.nReps = fileLOAD.ReadInt32
             BlankC.nWells = fileLOAD.ReadInt32
 
-            ReDim BlankC.Locations((BlankC.nReps * BlankC.nWells) - 1)
+            ReDim BlankC.Locations(23)
 
             For i As Integer = 1 To BlankC.nReps
                 For j As Integer = 1 To BlankC.nWells
@@ -751,7 +758,7 @@ Public Class FormMain
                 SampleC(k - 1).Dilution1 = CLng(fileLOAD.ReadDouble)
                 SampleC(k - 1).DilutionFactor = CSng(fileLOAD.ReadDouble)
 
-                ReDim SampleC(k - 1).Locations((SampleC(k - 1).nReps * SampleC(k - 1).nWells) - 1)
+                ReDim SampleC(k - 1).Locations(4 * 12)
 
                 For i As Integer = 1 To SampleC(k - 1).nReps
                     For j As Integer = 1 To SampleC(k - 1).nWells

@@ -78,10 +78,14 @@ Public Class LayOutTests
         Assert.That(TheWells(15).Name2, [Is].EqualTo("↓"))
         Assert.That(TheWells(3 + 2 * 12).Dilution, [Is].EqualTo(400))
 
+        ' A refused selection leaves nothing behind, for a new standard or a new replicate.
         F.NewToolStripMenuItem.PerformClick()
         Assert.That(Define(F.ButtonStd, 12, 13, 15), [Is].EqualTo({"Wells must be adjacent in single row or column"}))
-        F.NewToolStripMenuItem.PerformClick()
         Assert.That(Define(F.ButtonStd, 12, 13, 25), [Is].EqualTo({"Select single row or column"}))
+        Assert.That(Define(F.ButtonStd, Span(12, 6)), [Is].Empty)
+        Assert.That(Define(F.ButtonStd, 24, 25, 27, 28, 29, 30), [Is].EqualTo({"Wells must be adjacent in single row or column"}))
+        Assert.That(Define(F.ButtonStd, Span(24, 6)), [Is].Empty)
+        Assert.That(StdC.nReps, [Is].EqualTo(2))
     End Sub
 
     <Test>
@@ -104,6 +108,7 @@ Public Class LayOutTests
 
         Assert.That(Define(F.ButtonSample, Span(72, 3)), [Is].EqualTo({"Stample replicate length is" & Chr(13) & "different from previously defined"}))
         Assert.That(Define(F.ButtonSample, 84, 85, 86, 88), [Is].EqualTo({"Wells must be adjacent in single row or column"}))
+        Assert.That(SampleC(1).nReps, [Is].EqualTo(1))
     End Sub
 
     <Test>
@@ -158,15 +163,19 @@ Public Class LayOutTests
     <Test>
     Public Sub ViewMenuFillsTheGridWithNamesLayOutAndDilutions()
         DefineAll()
+        Define(F.ButtonBlank, 95)
         Dim Cell = Function(w As Integer) F.DataGridView1.Rows(w \ 12).Cells(w Mod 12).Value
         F.NamesToolStripMenuItem.PerformClick()
         Assert.That(Cell(13), [Is].EqualTo("StdA_02"))
+        Assert.That(Cell(95), [Is].EqualTo("Blank04"))
         F.LayOutToolStripMenuItem.PerformClick()
         Assert.That(Cell(12), [Is].EqualTo("StdA"))
         Assert.That(Cell(13), [Is].EqualTo("→"))
+        Assert.That(Cell(95), [Is].EqualTo("Blank04"))
         F.DilutionsToolStripMenuItem.PerformClick()
         Assert.That(Cell(13), [Is].EqualTo(200))
-        Assert.That(Cell(80), [Is].EqualTo(-1))
+        Assert.That(Cell(94), [Is].EqualTo(-1))
+        Assert.That(Cell(95), [Is].EqualTo(1))
     End Sub
 
     <Test>
@@ -183,6 +192,9 @@ Public Class LayOutTests
         F.TextBoxLowTol.Text = "1.5"
         F.TextBoxCV.Text = "20"
         DefineAll()
+        ' A refused selection adds no sample; a second sample is saved short of its replicates.
+        Assert.That(Define(F.ButtonSample, 64, 66), [Is].EqualTo({"Wells must be adjacent in single row or column"}))
+        Assert.That(Define(F.ButtonSample, Span(60, 4)), [Is].Empty)
         Dim Wells = TheWells.Select(Function(w) w.Name & "|" & w.Name2 & "|" & w.Dilution).ToArray()
         Ui.Run(Sub() F.SaveAsToolStripMenuItem.PerformClick(), File)
         Assert.That(Ui.DialogTitles, [Is].EqualTo({"Save Lay Out"}))
@@ -196,7 +208,20 @@ Public Class LayOutTests
         Assert.That(lowTol, [Is].EqualTo(1.5))
         Assert.That(CVcutOff, [Is].EqualTo(0.2).Within(0.000001))
         Assert.That(F.TextBoxCV.Text, [Is].EqualTo("20"))
-        Assert.That(numSamples, [Is].EqualTo(1))
+        Assert.That(numSamples, [Is].EqualTo(2))
+
+        ' The opened lay-out takes another blank, standard replicate and sample replicate.
+        Assert.That(Define(F.ButtonBlank, 3), [Is].Empty)
+        F.ListBoxStdReplics.SelectedItem = "Triplicate"
+        Assert.That(Define(F.ButtonStd, Span(72, 6)), [Is].Empty)
+        Assert.That(Define(F.ButtonSample, Span(84, 4)), [Is].Empty)
+        Dim Again As String = Path.Combine(Path.GetDirectoryName(File), "Again.ALO")
+        Ui.Run(Sub() F.SaveAsToolStripMenuItem.PerformClick(), Again)
+        F.NewToolStripMenuItem.PerformClick()
+        Ui.Run(Sub() F.OpenToolStripMenuItem.PerformClick(), Again)
+        Assert.That(TheWells(3).Name, [Is].EqualTo("Blank04"))
+        Assert.That(TheWells(77).Name, [Is].EqualTo("RefC_06"))
+        Assert.That(TheWells(87).Name, [Is].EqualTo("S02B_04"))
     End Sub
 
     <Test>
