@@ -26,7 +26,8 @@ Public Class ExcelWorkbook
     End Property
 
     ''' <summary>
-    ''' Writes the sheets in order with their names; numbers as numbers, text as inline strings,
+    ''' Writes the sheets in order with their names; numbers, and text that reads as a number in the
+    ''' current culture, as numbers (as Excel stores them), other text as inline strings,
     ''' struck-through cells in the second font.
     ''' </summary>
     Public Sub SaveAs(ByVal FileName As Object)
@@ -50,7 +51,7 @@ Public Class ExcelWorkbook
                     Dim line As New DocumentFormat.OpenXml.Spreadsheet.Row() With {.RowIndex = CUInt(row.Key)}
                     For Each cell In row.Value
                         Dim c As New DocumentFormat.OpenXml.Spreadsheet.Cell() With {.CellReference = ColumnName(cell.Key) & row.Key}
-                        If TypeOf cell.Value.Value Is String Or TypeOf cell.Value.Value Is Char Then
+                        If (TypeOf cell.Value.Value Is String AndAlso Not Double.TryParse(CStr(cell.Value.Value), New Double)) Or TypeOf cell.Value.Value Is Char Then
                             c.DataType = DocumentFormat.OpenXml.Spreadsheet.CellValues.InlineString
                             c.InlineString = New DocumentFormat.OpenXml.Spreadsheet.InlineString(New DocumentFormat.OpenXml.Spreadsheet.Text(CStr(cell.Value.Value)))
                         ElseIf cell.Value.Value IsNot Nothing Then

@@ -165,7 +165,7 @@ Module CurveFit
         TheRegression(k).Slope = p(1)
         TheRegression(k).IC50 = Math.Exp(p(2))
         TheRegression(k).Rsquare = 1 - ss / tot
-        TheRegression(k).MeanSq = ss / numValidStd
+        TheRegression(k).MeanSq = 1000 * ss / numValidStd
     End Sub
 
 End Module

@@ -331,7 +331,7 @@ Partial Module Dramelio
     ''' </summary>
     Public Sub ShowStdStats()
         FormMain.TextBoxStdRsq.Text = Math.Round(TheRegression(numIt).Rsquare, 4)
-        FormMain.TextBoxStdMSqx1k.Text = Math.Round(TheRegression(numIt).MeanSq * 1000, 3)
+        FormMain.TextBoxStdMSqx1k.Text = Math.Round(TheRegression(numIt).MeanSq, 3)
         FormMain.TextBoxStdBackC.Text = ConcToText(Math.Round(TheStdRes.ConcUndil, 3))
         FormMain.TextBoxStdNrWells.Text = numValidStd
         FormMain.TextBoxLowCutOD.Text = Math.Round(blankValue * lowTol, 3)
@@ -560,7 +560,7 @@ Partial Module Dramelio
                 SampleC(I - 1).nReps = b.ReadInt32
                 SampleC(I - 1).nWells = b.ReadInt32
                 SampleC(I - 1).Dilution1 = CLng(b.ReadDouble)
-                SampleC(I - 1).DilutionFactor = CLng(b.ReadDouble)
+                SampleC(I - 1).DilutionFactor = b.ReadDouble
                 ReDim SampleC(I - 1).Locations(0 To CLng(SampleC(I - 1).nReps) * SampleC(I - 1).nWells - 1)
                 For J = 1 To SampleC(I - 1).nReps
                     For K = 1 To SampleC(I - 1).nWells
@@ -588,7 +588,7 @@ Partial Module Dramelio
             For I = 0 To 95
                 TheWells(I).Name = b.ReadString
                 TheWells(I).Name2 = b.ReadString
-                TheWells(I).Dilution = CLng(b.ReadDouble)
+                TheWells(I).Dilution = b.ReadDouble
                 TheWells(I).OD = b.ReadDouble
                 TheWells(I).Included = b.ReadBoolean
                 TheWells(I).Concentration = b.ReadDouble

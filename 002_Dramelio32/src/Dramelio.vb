@@ -18,7 +18,7 @@ Partial Module Dramelio
         Dim Name2 As String
         Dim OD As Double
         Dim Concentration As Double
-        Dim Dilution As Long
+        Dim Dilution As Double
         Dim Included As Boolean
     End Structure
     Public Structure AStandard
@@ -303,9 +303,7 @@ Partial Module Dramelio
                 SampleC(c - 1).nReps = fo.ReadInt32()
                 SampleC(c - 1).nWells = fo.ReadInt32()
                 SampleC(c - 1).Dilution1 = fo.ReadDouble()
-                ' CLng rounds the sample dilution factor to a whole number, while the standard's
-                ' factor keeps its fraction.
-                SampleC(c - 1).DilutionFactor = CLng(fo.ReadDouble())
+                SampleC(c - 1).DilutionFactor = fo.ReadDouble()
                 ReDim SampleC(c - 1).Locations(SampleC(c - 1).nReps * SampleC(c - 1).nWells - 1)
                 For i = 1 To SampleC(c - 1).nReps
                     For j = 1 To SampleC(c - 1).nWells

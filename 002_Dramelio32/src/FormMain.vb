@@ -60,6 +60,7 @@ Public Class FormMain
         ' Current data is cleared before the merge form opens, whether or not anything was loaded.
         Call CleanFormMainBoxes()
         Call ClearWells()
+        Dramelio.numFilesToOpen = 0
         ' The main form is hidden rather than closed, so it and its controls stay alive while
         ' merging.
         Me.Hide()

@@ -19,7 +19,7 @@ Public Class AnalysisTests
         Assert.That(numSamples, [Is].EqualTo(3))
         Assert.That(TheWells(StdWell(1, 2)).Name, [Is].EqualTo("StdB_03"))
         Assert.That(TheWells(SampleWell(2, 0, 0)).Name, [Is].EqualTo("S03A_01"))
-        Assert.That(TheWells(SampleWell(0, 1, 2)).Dilution, [Is].EqualTo(400))
+        Assert.That(TheWells(SampleWell(0, 1, 2)).Dilution, [Is].EqualTo(22.5))
         Assert.That(F.TextBoxLayOutName.Text, [Is].EqualTo(StripFileName(Path.Combine(folder, "Test.ALO"), False)))
         Assert.That(F.TextBoxCVTol.Text, [Is].EqualTo("25"))
         Assert.That(Cell(0), [Is].EqualTo("Blank01"))
@@ -39,8 +39,8 @@ Public Class AnalysisTests
             Assert.That(.Rsquare, [Is].GreaterThan(TheRegression(0).Rsquare))
         End With
         Assert.That(numIt, [Is].InRange(1, 201))
-        Assert.That(TheSamRes(0).ConcUndil, [Is].EqualTo(Sample1).Within(1.5))
-        Assert.That(TheSamRes(0).ConcUndilW, [Is].EqualTo(Sample1).Within(1.5))
+        Assert.That(TheSamRes(0).ConcUndil, [Is].EqualTo(Sample1).Within(0.15))
+        Assert.That(TheSamRes(0).ConcUndilW, [Is].EqualTo(Sample1).Within(0.15))
         Assert.That(TheSamRes(0).ConcUndilCV, [Is].LessThan(0.01))
         Assert.That(TheSamRes(0).nValidWells, [Is].EqualTo(6))
         Assert.That(TheSamRes(0).RowGoes.Take(3), [Is].All.True)
@@ -57,7 +57,7 @@ Public Class AnalysisTests
         Dim ODs = TheWells.Select(Function(w) w.OD).ToArray()
         Ui.Run(Sub() F.OpenODValuesToolStripMenuItem.PerformClick(), WritePlate(folder, Readings(), True))
         Assert.That(TheWells.Select(Function(w) w.OD), [Is].EqualTo(ODs))
-        Assert.That(TheSamRes(0).ConcUndil, [Is].EqualTo(Sample1).Within(1.5))
+        Assert.That(TheSamRes(0).ConcUndil, [Is].EqualTo(Sample1).Within(0.15))
     End Sub
 
     <Test>

@@ -1,15 +1,16 @@
 ''' <summary>
 ''' Test input: a lay-out in the designer's .ALO format and an OD plate computed from FourPar.
 ''' Blanks A1-A4; a duplicate standard of 8 wells in rows B and C (1000 undiluted, first dilution
-''' 100, factor 2); three duplicate samples of 3 wells in rows D and E (first dilution 100, factor
-''' 2): sample 1 at 300 undiluted, sample 2 under the blank, sample 3 over the curve's maximum.
+''' 100, factor 2); three duplicate samples of 3 wells in rows D and E: sample 1 at 30 undiluted
+''' (first dilution 10, factor 1.5), sample 2 under the blank and sample 3 over the curve's maximum
+''' (first dilution 100, factor 2).
 ''' </summary>
 Public Module Plate
     Public Const MaxOD As Double = 2.5
     Public Const Blank As Double = 0.1
     Public Const Slope As Double = 1.2
     Public Const IC50 As Double = 2
-    Public Const Sample1 As Double = 300
+    Public Const Sample1 As Double = 30
 
     Public ReadOnly Property F As FormMain
         Get
@@ -52,8 +53,8 @@ Public Module Plate
             For s As Integer = 0 To 2
                 w.Write(2)
                 w.Write(3)
-                w.Write(100.0)
-                w.Write(2.0)
+                w.Write(If(s = 0, 10.0, 100.0))
+                w.Write(If(s = 0, 1.5, 2.0))
                 For r As Integer = 0 To 1
                     For d As Integer = 0 To 2
                         w.Write(SampleWell(s, r, d))
@@ -80,7 +81,7 @@ Public Module Plate
                 od(StdWell(r, d)) = Fmt(FourPar(1000 / (100 * 2 ^ d), MaxOD, Blank, Slope, IC50))
             Next
             For d As Integer = 0 To 2
-                od(SampleWell(0, r, d)) = Fmt(FourPar(Sample1 / (100 * 2 ^ d), MaxOD, Blank, Slope, IC50))
+                od(SampleWell(0, r, d)) = Fmt(FourPar(Sample1 / (10 * 1.5 ^ d), MaxOD, Blank, Slope, IC50))
                 od(SampleWell(1, r, d)) = Fmt(0.05)
                 od(SampleWell(2, r, d)) = Fmt(3.2)
             Next

@@ -24,14 +24,14 @@ Public Class WindowTests
         Dim Well As Integer = SampleWell(0, 1, 1)
         Dim Views() As ToolStripMenuItem = {F.NameToolStripMenuItem, F.LayOutToolStripMenuItem, F.DilutionToolStripMenuItem,
             F.ODValueToolStripMenuItem, F.ConcentationToolStripMenuItem, F.ConcUndilutedToolStripMenuItem}
-        Dim Expected() As Object = {"S01B_02", CStr(ChrW(8594)), 200, TheWells(Well).OD, CStr(TheWells(Well).Concentration),
-            CStr(TheWells(Well).Concentration * 200)}
+        Dim Expected() As Object = {"S01B_02", CStr(ChrW(8594)), 15, TheWells(Well).OD, CStr(TheWells(Well).Concentration),
+            CStr(TheWells(Well).Concentration * 15)}
         For Mode As Integer = 0 To 5
             Views(Mode).PerformClick()
             Assert.That(mainResType, [Is].EqualTo(Mode))
             Assert.That(Cell(Well), [Is].EqualTo(Expected(Mode)), "view " & Mode)
         Next
-        Assert.That(CDbl(Cell(Well)), [Is].EqualTo(Sample1).Within(3))
+        Assert.That(CDbl(Cell(Well)), [Is].EqualTo(Sample1).Within(0.3))
         Assert.That(F.DataGridView1.Rows(Well \ 12).Cells(Well Mod 12).Style.BackColor.B, [Is].EqualTo(OD2RGB(TheWells(Well).OD, maxPlate, minPlate)))
         Assert.That(F.DataGridView1.Rows(70 \ 12).Cells(70 Mod 12).Style.ForeColor, [Is].EqualTo(Drawing.Color.Black))
         Assert.That(F.DataGridView1.Rows(SampleWell(1, 0, 0) \ 12).Cells(SampleWell(1, 0, 0) Mod 12).Style.ForeColor, [Is].EqualTo(Drawing.Color.Gray))
@@ -112,7 +112,7 @@ Public Class WindowTests
         Assert.That(TheWells(SampleWell(0, 1, 0)).Included, [Is].False)
         Assert.That(TheSamRes(0).nValidWells, [Is].EqualTo(5))
         Assert.That(TheSamRes(0).ConcUndil, [Is].Not.EqualTo(Before))
-        Assert.That(TheSamRes(0).ConcUndil, [Is].EqualTo(Sample1).Within(1.5))
+        Assert.That(TheSamRes(0).ConcUndil, [Is].EqualTo(Sample1).Within(0.15))
         Assert.That(S.TextBox109.Text, [Is].EqualTo("5"))
 
         S.Button3.PerformClick()
