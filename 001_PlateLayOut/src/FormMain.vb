@@ -400,7 +400,7 @@ Public Class FormMain
         ' Index + 1 is the replicate count, as in defSample.
         Dim nRepsLocal As Integer = (ListBoxStdReplics.SelectedIndex) + 1
 
-        If nWellsDataGrid < 3 Then
+        If nWellsDataGrid < 4 Then
             MessageBox.Show("Select at least four Wells", "Warning")
             Exit Sub
         End If
@@ -432,10 +432,11 @@ Public Class FormMain
             ' Define direction
             If i > 0 Then
                 ' Wells are indexed row * 12 + column, so a step of 1 is the next well in the same
-                ' row and 12 is the next well down the same column. The first step sets sFor and
+                ' row unless it lands in column 1 of the next row, and 12 is the next well down the
+                ' same column. The first step sets sFor and
                 ' every later step must repeat it: 3,4,5 or 3,15,27 pass, while 3,4,16 is refused.
                 arrDiff = WellListDataGrid(i) - WellListDataGrid(i - 1)
-                If (arrDiff = 1) Or (arrDiff = 12) Then
+                If (arrDiff = 1 And WellListDataGrid(i) Mod 12 > 0) Or (arrDiff = 12) Then
                     ' sFor is first set when i = 1, so the comparison starts at the third well.
                     If (i > 1) And (arrDiff <> sFor) Then
                         MessageBox.Show("Select single row or column", "Warning")
@@ -562,7 +563,7 @@ Public Class FormMain
             If i > 0 Then
                 arrDiff = WellListDataGrid(i) - WellListDataGrid(i - 1)
 
-                If (arrDiff = 1) Or (arrDiff = 12) Then
+                If (arrDiff = 1 And WellListDataGrid(i) Mod 12 > 0) Or (arrDiff = 12) Then
                     If (i > 1) And (arrDiff <> sFor) Then
                         MessageBox.Show("Select single row or column", "Warning")
                         Exit Sub
@@ -700,78 +701,81 @@ Public Class FormMain
             ' wells, blank wells, then for each sample its replicates, wells, first dilution,
             ' factor and wells. Changing one side breaks files written by the other.
             Dim fileLOAD As BinaryReader = New BinaryReader(New FileStream(ResStr, FileMode.Open))
+            Try
 
-            'Read Header, use for legacy and version control
+                'Read Header, use for legacy and version control
 
-            FormatOpen = fileLOAD.ReadString
-            hiTol = fileLOAD.ReadDouble
-            lowTol = fileLOAD.ReadDouble
-            CVcutOff = fileLOAD.ReadDouble
-            stdName = fileLOAD.ReadString
+                FormatOpen = fileLOAD.ReadString
+                hiTol = fileLOAD.ReadDouble
+                lowTol = fileLOAD.ReadDouble
+                CVcutOff = fileLOAD.ReadDouble
+                stdName = fileLOAD.ReadString
 
-            numSamples = fileLOAD.ReadInt32
+                numSamples = fileLOAD.ReadInt32
 
 
-            StdC.nReps = fileLOAD.ReadInt32
-            StdC.nWells = fileLOAD.ReadInt32
+                StdC.nReps = fileLOAD.ReadInt32
+                StdC.nWells = fileLOAD.ReadInt32
 
-            ' Dilution1 is written as a double and converted back to Long here.
-            StdC.Dilution1 = CLng(CSng(fileLOAD.ReadDouble))
-            StdC.DilutionFactor = fileLOAD.ReadDouble
-            ConcStdUndil = fileLOAD.ReadDouble
+                ' Dilution1 is written as a double and converted back to Long here.
+                StdC.Dilution1 = CLng(CSng(fileLOAD.ReadDouble))
+                StdC.DilutionFactor = fileLOAD.ReadDouble
+                ConcStdUndil = fileLOAD.ReadDouble
 
-            ListBoxStdReplics.SelectedIndex = StdC.nReps - 1
+                ListBoxStdReplics.SelectedIndex = StdC.nReps - 1
 
-            ' Sized as the define routines size them, so that more wells can be added after Open.
-            ReDim StdC.Locations(4 * 12)
+                ' Sized as the define routines size them, so that more wells can be added after Open.
+                ReDim StdC.Locations(4 * 12)
 
-            For i As Integer = 1 To StdC.nReps
-                For j As Integer = 1 To StdC.nWells
-                    StdC.Locations(j - 1 + (i - 1) * StdC.nWells) = CInt(fileLOAD.ReadInt32)
-                    ' Marking the wells used keeps the define routines from assigning them again.
-                    TheWells(StdC.Locations(j - 1 + (i - 1) * StdC.nWells)).WellUsed = True
-                Next
-            Next
-
-            BlankC.nReps = fileLOAD.ReadInt32
-            BlankC.nWells = fileLOAD.ReadInt32
-
-            ReDim BlankC.Locations(23)
-
-            For i As Integer = 1 To BlankC.nReps
-                For j As Integer = 1 To BlankC.nWells
-                    BlankC.Locations(j - 1 + (i - 1) * BlankC.nWells) = CInt(fileLOAD.ReadInt32)
-                    TheWells(BlankC.Locations(j - 1 + (i - 1) * BlankC.nWells)).WellUsed = True
-                Next
-            Next
-
-            For k As Integer = 1 To numSamples
-
-                SampleC(k - 1).nReps = fileLOAD.ReadInt32
-                If k = 1 Then
-                    ' The first sample's count drives the list because all samples share one
-                    ' replicate count.
-                    ListBoxSampleReplics.SelectedIndex = SampleC(0).nReps - 1
-                End If
-
-                SampleC(k - 1).nWells = fileLOAD.ReadInt32
-                SampleC(k - 1).Dilution1 = CLng(fileLOAD.ReadDouble)
-                SampleC(k - 1).DilutionFactor = CSng(fileLOAD.ReadDouble)
-
-                ReDim SampleC(k - 1).Locations(4 * 12)
-
-                For i As Integer = 1 To SampleC(k - 1).nReps
-                    For j As Integer = 1 To SampleC(k - 1).nWells
-                        SampleC(k - 1).Locations(j - 1 + (i - 1) * SampleC(k - 1).nWells) = CInt(fileLOAD.ReadInt32)
-                        TheWells(SampleC(k - 1).Locations(j - 1 + (i - 1) * SampleC(k - 1).nWells)).WellUsed = True
+                For i As Integer = 1 To StdC.nReps
+                    For j As Integer = 1 To StdC.nWells
+                        StdC.Locations(j - 1 + (i - 1) * StdC.nWells) = CInt(fileLOAD.ReadInt32)
+                        ' Marking the wells used keeps the define routines from assigning them again.
+                        TheWells(StdC.Locations(j - 1 + (i - 1) * StdC.nWells)).WellUsed = True
                     Next
                 Next
-                SampleDef(k - 1) = True
-            Next
 
-            ' Closed before the controls are filled, because each assignment below raises its
-            ' TextChanged handler, which re-validates and redraws.
-            fileLOAD.Close()
+                BlankC.nReps = fileLOAD.ReadInt32
+                BlankC.nWells = fileLOAD.ReadInt32
+
+                ReDim BlankC.Locations(23)
+
+                For i As Integer = 1 To BlankC.nReps
+                    For j As Integer = 1 To BlankC.nWells
+                        BlankC.Locations(j - 1 + (i - 1) * BlankC.nWells) = CInt(fileLOAD.ReadInt32)
+                        TheWells(BlankC.Locations(j - 1 + (i - 1) * BlankC.nWells)).WellUsed = True
+                    Next
+                Next
+
+                For k As Integer = 1 To numSamples
+
+                    SampleC(k - 1).nReps = fileLOAD.ReadInt32
+                    If k = 1 Then
+                        ' The first sample's count drives the list because all samples share one
+                        ' replicate count.
+                        ListBoxSampleReplics.SelectedIndex = SampleC(0).nReps - 1
+                    End If
+
+                    SampleC(k - 1).nWells = fileLOAD.ReadInt32
+                    SampleC(k - 1).Dilution1 = CLng(fileLOAD.ReadDouble)
+                    SampleC(k - 1).DilutionFactor = CSng(fileLOAD.ReadDouble)
+
+                    ReDim SampleC(k - 1).Locations(4 * 12)
+
+                    For i As Integer = 1 To SampleC(k - 1).nReps
+                        For j As Integer = 1 To SampleC(k - 1).nWells
+                            SampleC(k - 1).Locations(j - 1 + (i - 1) * SampleC(k - 1).nWells) = CInt(fileLOAD.ReadInt32)
+                            TheWells(SampleC(k - 1).Locations(j - 1 + (i - 1) * SampleC(k - 1).nWells)).WellUsed = True
+                        Next
+                    Next
+                    SampleDef(k - 1) = True
+                Next
+
+            Finally
+                ' Closed, also when a read fails, before the controls are filled, because each
+                ' assignment below raises its TextChanged handler, which re-validates and redraws.
+                fileLOAD.Close()
+            End Try
 
             'Current version of application is not backward compatible for loading Lay Outs
             BlankDef = True
@@ -873,63 +877,66 @@ Public Class FormMain
 
             ' FileMode.Create overwrites an existing file of that name.
             Dim fileSave As BinaryWriter = New BinaryWriter(New FileStream(ResStr, FileMode.Create))
+            Try
 
-            'Save header information
+                'Save header information
 
-            fileSave.Write(ResStr)
-            ' This order (hiTol before lowTol, CV as a fraction) is the layout readALO expects.
-            ' The string written just before is the save path, which readALO reads back into
-            ' FormatOpen.
-            fileSave.Write(CDbl(hiTol))
-            fileSave.Write(CDbl(lowTol))
-            fileSave.Write(CDbl(CVcutOff))
-            fileSave.Write(CStr(stdName))
+                fileSave.Write(ResStr)
+                ' This order (hiTol before lowTol, CV as a fraction) is the layout readALO expects.
+                ' The string written just before is the save path, which readALO reads back into
+                ' FormatOpen.
+                fileSave.Write(CDbl(hiTol))
+                fileSave.Write(CDbl(lowTol))
+                fileSave.Write(CDbl(CVcutOff))
+                fileSave.Write(CStr(stdName))
 
-            'Save number of Replicates and Wells etc.
-            fileSave.Write(CInt(SampleNumActual))
-            fileSave.Write(CInt(StdC.nReps))
-            fileSave.Write(CInt(StdC.nWells))
+                'Save number of Replicates and Wells etc.
+                fileSave.Write(CInt(SampleNumActual))
+                fileSave.Write(CInt(StdC.nReps))
+                fileSave.Write(CInt(StdC.nWells))
 
-            fileSave.Write(CDbl(StdC.Dilution1))
-            fileSave.Write(CDbl(StdC.DilutionFactor))
-            fileSave.Write(CDbl(ConcStdUndil))
+                fileSave.Write(CDbl(StdC.Dilution1))
+                fileSave.Write(CDbl(StdC.DilutionFactor))
+                fileSave.Write(CDbl(ConcStdUndil))
 
-            'Standard
-            For i = 1 To CInt(StdC.nReps)
-                For j = 1 To CInt(StdC.nWells)
-                    ' Only the first replicates * wells entries of the location buffer are
-                    ' written.
-                    fileSave.Write(CInt(StdC.Locations(j - 1 + (i - 1) * CInt(StdC.nWells))))
-                Next j
-            Next i
-
-            'Blank
-            fileSave.Write(CInt(BlankC.nReps))
-            fileSave.Write(CInt(BlankC.nWells))
-
-            For i = 1 To BlankC.nReps
-                For j = 1 To BlankC.nWells
-                    fileSave.Write(CInt(BlankC.Locations(j - 1 + (i - 1) * CInt(BlankC.nWells))))
-                Next j
-            Next i
-
-            'Samples
-            For k = 1 To CInt(numSamples)
-
-                fileSave.Write(CInt(SampleC(k - 1).nReps))
-                fileSave.Write(CInt(SampleC(k - 1).nWells))
-                fileSave.Write(CDbl(SampleC(k - 1).Dilution1))
-                fileSave.Write(CDbl(SampleC(k - 1).DilutionFactor))
-
-                For i = 1 To SampleC(k - 1).nReps
-                    For j = 1 To SampleC(k - 1).nWells
-                        fileSave.Write(CInt(SampleC(k - 1).Locations(j - 1 + (i - 1) * CInt(SampleC(k - 1).nWells))))
+                'Standard
+                For i = 1 To CInt(StdC.nReps)
+                    For j = 1 To CInt(StdC.nWells)
+                        ' Only the first replicates * wells entries of the location buffer are
+                        ' written.
+                        fileSave.Write(CInt(StdC.Locations(j - 1 + (i - 1) * CInt(StdC.nWells))))
                     Next j
                 Next i
 
-            Next k
+                'Blank
+                fileSave.Write(CInt(BlankC.nReps))
+                fileSave.Write(CInt(BlankC.nWells))
 
-            fileSave.Close()
+                For i = 1 To BlankC.nReps
+                    For j = 1 To BlankC.nWells
+                        fileSave.Write(CInt(BlankC.Locations(j - 1 + (i - 1) * CInt(BlankC.nWells))))
+                    Next j
+                Next i
+
+                'Samples
+                For k = 1 To CInt(numSamples)
+
+                    fileSave.Write(CInt(SampleC(k - 1).nReps))
+                    fileSave.Write(CInt(SampleC(k - 1).nWells))
+                    fileSave.Write(CDbl(SampleC(k - 1).Dilution1))
+                    fileSave.Write(CDbl(SampleC(k - 1).DilutionFactor))
+
+                    For i = 1 To SampleC(k - 1).nReps
+                        For j = 1 To SampleC(k - 1).nWells
+                            fileSave.Write(CInt(SampleC(k - 1).Locations(j - 1 + (i - 1) * CInt(SampleC(k - 1).nWells))))
+                        Next j
+                    Next i
+
+                Next k
+
+            Finally
+                fileSave.Close()
+            End Try
 
         End If
 

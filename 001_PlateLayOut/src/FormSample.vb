@@ -1,4 +1,4 @@
-Public Class FormSample
+﻿Public Class FormSample
 
     Private Sub FormSample_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Assigning these boxes fires their TextChanged handlers, so loading and every navigation
@@ -70,10 +70,15 @@ Public Class FormSample
     End Sub
 
     Private Sub TextBoxSamNr_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxSamNr.TextChanged
+        ' A typed number from 1 to numSamples selects that sample and loads its dilutions. Less than
+        ' 1 is set back to 1, which re-fires this handler.
         If IsNumeric(TextBoxSamNr.Text) = True Then
-            If TextBoxSamNr.Text < 0 Then
+            If TextBoxSamNr.Text < 1 Then
                 TextBoxSamNr.Text = 1
-                SampleNum = 0
+            ElseIf TextBoxSamNr.Text <= numSamples Then
+                SampleNum = TextBoxSamNr.Text - 1
+                TextBoxSampleDil1.Text = SampleC(SampleNum).Dilution1
+                TextBoxSampleDilFac.Text = SampleC(SampleNum).DilutionFactor
             End If
         End If
 

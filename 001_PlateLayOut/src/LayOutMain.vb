@@ -39,11 +39,12 @@ Module LayOutMain
 
     ''' <summary>
     ''' ReturnPath True gives the folder with its trailing backslash, otherwise the part after it,
-    ''' e.g. "C:\data\plate.txt" gives "C:\data\" or "plate.txt".
+    ''' e.g. "C:\data\plate.txt" gives "C:\data\" or "plate.txt". A name with no backslash gives an
+    ''' empty path, or the whole name.
     ''' </summary>
     Function StripFileName(ByVal FileName As String, ByVal ReturnPath As Boolean) As String
-        Dim ii As Integer = 0, lastSlash As Integer
-        For ii = 1 To Len(FileName) - 1
+        Dim ii As Integer = 0, lastSlash As Integer = -1
+        For ii = 0 To Len(FileName) - 1
             If FileName(ii) = "\" Then lastSlash = ii
         Next ii
         If ReturnPath = True Then

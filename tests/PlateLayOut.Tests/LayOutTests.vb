@@ -80,8 +80,8 @@ Public Class LayOutTests
 
         ' A refused selection leaves nothing behind, for a new standard or a new replicate.
         F.NewToolStripMenuItem.PerformClick()
-        Assert.That(Define(F.ButtonStd, 12, 13, 15), [Is].EqualTo({"Wells must be adjacent in single row or column"}))
-        Assert.That(Define(F.ButtonStd, 12, 13, 25), [Is].EqualTo({"Select single row or column"}))
+        Assert.That(Define(F.ButtonStd, 12, 13, 14, 16), [Is].EqualTo({"Wells must be adjacent in single row or column"}))
+        Assert.That(Define(F.ButtonStd, 12, 13, 14, 26), [Is].EqualTo({"Select single row or column"}))
         Assert.That(Define(F.ButtonStd, Span(12, 6)), [Is].Empty)
         Assert.That(Define(F.ButtonStd, 24, 25, 27, 28, 29, 30), [Is].EqualTo({"Wells must be adjacent in single row or column"}))
         Assert.That(Define(F.ButtonStd, Span(24, 6)), [Is].Empty)
@@ -136,6 +136,13 @@ Public Class LayOutTests
             Assert.That(SampleC(1).Dilution1, [Is].EqualTo(10))
             Assert.That(TheWells(61).Dilution, [Is].EqualTo(20))
             Assert.That(TheWells(37).Dilution, [Is].EqualTo(200))
+
+            ' A typed sample number selects that sample, whose dilutions the boxes then show and edit.
+            S.TextBoxSamNr.Text = "1"
+            Assert.That(S.TextBoxSampleDil1.Text, [Is].EqualTo("100"))
+            S.TextBoxSampleDilFac.Text = "3"
+            Assert.That(SampleC(0).DilutionFactor, [Is].EqualTo(3))
+            Assert.That(SampleC(1).DilutionFactor, [Is].EqualTo(2))
         Finally
             S.Close()
         End Try
