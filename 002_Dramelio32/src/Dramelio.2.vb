@@ -389,87 +389,90 @@ Partial Module Dramelio
             FormMain.Text = "DRAMELIO 3.2 " + StripFileName(p, False)
             ' FileMode.Create replaces any existing file of the same name.
             b = New BinaryWriter(New FileStream(p, FileMode.Create))
+            Try
 
-            ' Save frmt file contents
-            b.Write(FormatOpen)
+                ' Save frmt file contents
+                b.Write(FormatOpen)
 
-            ' The tolerances are held as Single but written as Double, matching the ReadDouble
-            ' calls on load.
-            b.Write(CDbl(hiTol))
-            b.Write(CDbl(lowTol))
-            b.Write(CDbl(CVcutOff))
+                ' The tolerances are held as Single but written as Double, matching the ReadDouble
+                ' calls on load.
+                b.Write(CDbl(hiTol))
+                b.Write(CDbl(lowTol))
+                b.Write(CDbl(CVcutOff))
 
-            ' Stdandard layout
-            b.Write(stdName)
-            b.Write(numSamples)
-            b.Write(StdC.nReps)
-            b.Write(StdC.nWells)
-            b.Write(CDbl(StdC.Dilution1))
-            b.Write(CDbl(StdC.DilutionFactor))
-            b.Write(CDbl(ConcStdUndil))
-            For I = 1 To StdC.nReps
-                For J = 1 To StdC.nWells
-                    b.Write(StdC.Locations(J - 1 + (I - 1) * StdC.nWells))
-                Next
-            Next
-
-            ' Blank Layout
-            b.Write(BlankC.nReps)
-            b.Write(BlankC.nWells)
-            For I = 1 To BlankC.nReps
-                For J = 1 To BlankC.nWells
-                    b.Write(BlankC.Locations(J - 1 + (I - 1) * BlankC.nWells))
-                Next
-            Next
-
-            ' Sample Layouts
-            For I = 1 To numSamples
-                b.Write(SampleC(I - 1).nReps)
-                b.Write(SampleC(I - 1).nWells)
-                b.Write(CDbl(SampleC(I - 1).Dilution1))
-                b.Write(CDbl(SampleC(I - 1).DilutionFactor))
-                For J = 1 To SampleC(I - 1).nReps
-                    For K = 1 To SampleC(I - 1).nWells
-                        b.Write(SampleC(I - 1).Locations(K - 1 + (J - 1) * SampleC(I - 1).nWells))
+                ' Stdandard layout
+                b.Write(stdName)
+                b.Write(numSamples)
+                b.Write(StdC.nReps)
+                b.Write(StdC.nWells)
+                b.Write(CDbl(StdC.Dilution1))
+                b.Write(CDbl(StdC.DilutionFactor))
+                b.Write(CDbl(ConcStdUndil))
+                For I = 1 To StdC.nReps
+                    For J = 1 To StdC.nWells
+                        b.Write(StdC.Locations(J - 1 + (I - 1) * StdC.nWells))
                     Next
                 Next
-            Next
 
-            ' Only sample names are saved from TheSamRes. Means, CVs and concentrations are
-            ' recomputed from the wells and curves after loading.
-            b.Write(NamesOpen)
-            For I = 1 To numSamples
-                b.Write(TheSamRes(I - 1).Name)
-            Next
+                ' Blank Layout
+                b.Write(BlankC.nReps)
+                b.Write(BlankC.nWells)
+                For I = 1 To BlankC.nReps
+                    For J = 1 To BlankC.nWells
+                        b.Write(BlankC.Locations(J - 1 + (I - 1) * BlankC.nWells))
+                    Next
+                Next
 
-            ' Save OD file contents
+                ' Sample Layouts
+                For I = 1 To numSamples
+                    b.Write(SampleC(I - 1).nReps)
+                    b.Write(SampleC(I - 1).nWells)
+                    b.Write(CDbl(SampleC(I - 1).Dilution1))
+                    b.Write(CDbl(SampleC(I - 1).DilutionFactor))
+                    For J = 1 To SampleC(I - 1).nReps
+                        For K = 1 To SampleC(I - 1).nWells
+                            b.Write(SampleC(I - 1).Locations(K - 1 + (J - 1) * SampleC(I - 1).nWells))
+                        Next
+                    Next
+                Next
 
-            b.Write(ODOpen)
+                ' Only sample names are saved from TheSamRes. Means, CVs and concentrations are
+                ' recomputed from the wells and curves after loading.
+                b.Write(NamesOpen)
+                For I = 1 To numSamples
+                    b.Write(TheSamRes(I - 1).Name)
+                Next
 
-            ' The plate is always taken as 96 wells, indexed 0 to 95.
-            For I = 0 To 95
-                b.Write(TheWells(I).Name)
-                b.Write(TheWells(I).Name2)
-                b.Write(CDbl(TheWells(I).Dilution))
-                b.Write(CDbl(TheWells(I).OD))
-                b.Write(TheWells(I).Included)
-                b.Write(CDbl(TheWells(I).Concentration))
-            Next
+                ' Save OD file contents
 
-            ' save regression curves
-            b.Write(numIt)
-            b.Write(numValidStd)
-            ' numIt + 1 curves are written, indices 0 through numIt. The one at numIt is the curve
-            ' used for plotting and weights.
-            For I = 0 To numIt
-                b.Write(TheRegression(I).Rsquare)
-                b.Write(TheRegression(I).MeanSq)
-                b.Write(TheRegression(I).maxOD)
-                b.Write(TheRegression(I).Slope)
-                b.Write(TheRegression(I).IC50)
-            Next
+                b.Write(ODOpen)
 
-            b.Close()
+                ' The plate is always taken as 96 wells, indexed 0 to 95.
+                For I = 0 To 95
+                    b.Write(TheWells(I).Name)
+                    b.Write(TheWells(I).Name2)
+                    b.Write(CDbl(TheWells(I).Dilution))
+                    b.Write(CDbl(TheWells(I).OD))
+                    b.Write(TheWells(I).Included)
+                    b.Write(CDbl(TheWells(I).Concentration))
+                Next
+
+                ' save regression curves
+                b.Write(numIt)
+                b.Write(numValidStd)
+                ' numIt + 1 curves are written, indices 0 through numIt. The one at numIt is the curve
+                ' used for plotting and weights.
+                For I = 0 To numIt
+                    b.Write(TheRegression(I).Rsquare)
+                    b.Write(TheRegression(I).MeanSq)
+                    b.Write(TheRegression(I).maxOD)
+                    b.Write(TheRegression(I).Slope)
+                    b.Write(TheRegression(I).IC50)
+                Next
+
+            Finally
+                b.Close()
+            End Try
         End If
     End Sub ' Sub Save ReS
 
@@ -516,140 +519,143 @@ Partial Module Dramelio
             FormMain.Text = "DRAMELIO 3.2 " + StripFileName(p, False)
 
             b = New BinaryReader(New FileStream(p, FileMode.Open))
+            Try
 
-            ' Get Layout file contents
-            FormatOpen = b.ReadString
+                ' Get Layout file contents
+                FormatOpen = b.ReadString
 
-            hiTol = b.ReadDouble
-            lowTol = b.ReadDouble
-            CVcutOff = b.ReadDouble
+                hiTol = b.ReadDouble
+                lowTol = b.ReadDouble
+                CVcutOff = b.ReadDouble
 
-            ' Standard Layout
-            stdName = b.ReadString
-            numSamples = b.ReadInt32
-            Dramelio.StdC.nReps = b.ReadInt32
-            StdC.nWells = b.ReadInt32
-            StdC.Dilution1 = CLng(CSng(b.ReadDouble))
-            StdC.DilutionFactor = b.ReadDouble
-            ConcStdUndil = b.ReadDouble
-            ' Locations is resized to nReps * nWells before filling, in the same replicate-major
-            ' order it was written.
-            ReDim StdC.Locations(0 To StdC.nReps * StdC.nWells - 1)
-            For I = 1 To StdC.nReps
-                For J = 1 To StdC.nWells
-                    StdC.Locations(J - 1 + (I - 1) * StdC.nWells) = b.ReadInt32
-                Next
-            Next
-
-            ' Blanks Layout
-            BlankC.nReps = b.ReadInt32
-            BlankC.nWells = b.ReadInt32
-            ReDim BlankC.Locations(0 To BlankC.nReps * BlankC.nWells - 1)
-            For I = 1 To BlankC.nReps
-                For J = 1 To BlankC.nWells
-                    BlankC.Locations(J - 1 + (I - 1) * BlankC.nWells) = b.ReadInt32
-                Next
-            Next
-
-            ' Sample Layouts
-
-            For I = 1 To numSamples
-                ' SampleC, TheSamRes, TheWells and TheRegression are not resized here. They must
-                ' already hold numSamples samples, 96 wells and numIt + 1 curves, or the loops run
-                ' past their ends.
-                SampleC(I - 1).nReps = b.ReadInt32
-                SampleC(I - 1).nWells = b.ReadInt32
-                SampleC(I - 1).Dilution1 = CLng(b.ReadDouble)
-                SampleC(I - 1).DilutionFactor = b.ReadDouble
-                ReDim SampleC(I - 1).Locations(0 To CLng(SampleC(I - 1).nReps) * SampleC(I - 1).nWells - 1)
-                For J = 1 To SampleC(I - 1).nReps
-                    For K = 1 To SampleC(I - 1).nWells
-                        SampleC(I - 1).Locations(K - 1 + (J - 1) * SampleC(I - 1).nWells) = b.ReadInt32
+                ' Standard Layout
+                stdName = b.ReadString
+                numSamples = b.ReadInt32
+                Dramelio.StdC.nReps = b.ReadInt32
+                StdC.nWells = b.ReadInt32
+                StdC.Dilution1 = CLng(CSng(b.ReadDouble))
+                StdC.DilutionFactor = b.ReadDouble
+                ConcStdUndil = b.ReadDouble
+                ' Locations is resized to nReps * nWells before filling, in the same replicate-major
+                ' order it was written.
+                ReDim StdC.Locations(0 To StdC.nReps * StdC.nWells - 1)
+                For I = 1 To StdC.nReps
+                    For J = 1 To StdC.nWells
+                        StdC.Locations(J - 1 + (I - 1) * StdC.nWells) = b.ReadInt32
                     Next
                 Next
-            Next
 
-            ' Sample ID's
+                ' Blanks Layout
+                BlankC.nReps = b.ReadInt32
+                BlankC.nWells = b.ReadInt32
+                ReDim BlankC.Locations(0 To BlankC.nReps * BlankC.nWells - 1)
+                For I = 1 To BlankC.nReps
+                    For J = 1 To BlankC.nWells
+                        BlankC.Locations(J - 1 + (I - 1) * BlankC.nWells) = b.ReadInt32
+                    Next
+                Next
 
-            NamesOpen = b.ReadString
-            For I = 1 To numSamples
-                TheSamRes(I - 1).Name = b.ReadString
-            Next
+                ' Sample Layouts
 
-            ' Get OD file contents
+                For I = 1 To numSamples
+                    ' SampleC, TheSamRes, TheWells and TheRegression are not resized here. They must
+                    ' already hold numSamples samples, 96 wells and numIt + 1 curves, or the loops run
+                    ' past their ends.
+                    SampleC(I - 1).nReps = b.ReadInt32
+                    SampleC(I - 1).nWells = b.ReadInt32
+                    SampleC(I - 1).Dilution1 = CLng(b.ReadDouble)
+                    SampleC(I - 1).DilutionFactor = b.ReadDouble
+                    ReDim SampleC(I - 1).Locations(0 To CLng(SampleC(I - 1).nReps) * SampleC(I - 1).nWells - 1)
+                    For J = 1 To SampleC(I - 1).nReps
+                        For K = 1 To SampleC(I - 1).nWells
+                            SampleC(I - 1).Locations(K - 1 + (J - 1) * SampleC(I - 1).nWells) = b.ReadInt32
+                        Next
+                    Next
+                Next
 
-            ODOpen = b.ReadString
+                ' Sample ID's
+
+                NamesOpen = b.ReadString
+                For I = 1 To numSamples
+                    TheSamRes(I - 1).Name = b.ReadString
+                Next
+
+                ' Get OD file contents
+
+                ODOpen = b.ReadString
 
 
-            ' These starting values are replaced by the first reading below 100 and the first
-            ' above 0.
-            maxPlate = 0
-            minPlate = 100
-            For I = 0 To 95
-                TheWells(I).Name = b.ReadString
-                TheWells(I).Name2 = b.ReadString
-                TheWells(I).Dilution = b.ReadDouble
-                TheWells(I).OD = b.ReadDouble
-                TheWells(I).Included = b.ReadBoolean
-                TheWells(I).Concentration = b.ReadDouble
-                ' Readings of 9.998 or more are left out of the maximum, so they do not set the
-                ' top of the colour scale. The minimum has no such limit.
-                If TheWells(I).OD > maxPlate And TheWells(I).OD < 9.998 Then
-                    maxPlate = CSng(TheWells(I).OD)
+                ' These starting values are replaced by the first reading below 100 and the first
+                ' above 0.
+                maxPlate = 0
+                minPlate = 100
+                For I = 0 To 95
+                    TheWells(I).Name = b.ReadString
+                    TheWells(I).Name2 = b.ReadString
+                    TheWells(I).Dilution = b.ReadDouble
+                    TheWells(I).OD = b.ReadDouble
+                    TheWells(I).Included = b.ReadBoolean
+                    TheWells(I).Concentration = b.ReadDouble
+                    ' Readings of 9.998 or more are left out of the maximum, so they do not set the
+                    ' top of the colour scale. The minimum has no such limit.
+                    If TheWells(I).OD > maxPlate And TheWells(I).OD < 9.998 Then
+                        maxPlate = CSng(TheWells(I).OD)
+                    End If
+                    If TheWells(I).OD < minPlate Then
+                        minPlate = CSng(TheWells(I).OD)
+                    End If
+                Next
+
+                ' Ensure that color axis extremes are represented by a colour
+
+                maxPlate += 0.00001
+                minPlate -= 0.00001
+
+                ' Fill Regression curves
+
+                numIt = b.ReadInt32
+                numValidStd = b.ReadInt32
+                For I = 0 To numIt
+                    TheRegression(I).Rsquare = b.ReadDouble
+                    TheRegression(I).MeanSq = b.ReadDouble
+                    TheRegression(I).maxOD = b.ReadDouble
+                    TheRegression(I).Slope = b.ReadDouble
+                    TheRegression(I).IC50 = b.ReadDouble
+                Next
+
+
+                FormMain.TextBoxLayOutName.Text = StripFileName(FormatOpen, False)
+                FormMain.TextBoxODFileName.Text = StripFileName(ODOpen, False)
+                ' "None" marks an analysis saved without a names file, and is shown as is rather than
+                ' as a path.
+                If NamesOpen = "None" Then
+                    FormMain.TextBoxNamesFileName.Text = "None"
+                Else
+                    FormMain.TextBoxNamesFileName.Text = StripFileName(NamesOpen, False)
                 End If
-                If TheWells(I).OD < minPlate Then
-                    minPlate = CSng(TheWells(I).OD)
-                End If
-            Next
+                FormMain.TextBoxLowTol.Text = lowTol
+                FormMain.TextBoxHiTol.Text = hiTol
+                ' CVcutOff is a fraction and is shown as a percentage, so 0.15 appears as 15.
+                FormMain.TextBoxCVTol.Text = CVcutOff * 100
 
-            ' Ensure that color axis extremes are represented by a colour
+                FormatRead = True
+                ODRead = True
+                ' All four flags are set as if each input had been opened separately. NamesRead is set
+                ' even when the names file is "None", so sample names go into the window title.
+                NamesRead = True
+                CurveFitted = True
 
-            maxPlate += 0.00001
-            minPlate -= 0.00001
-
-            ' Fill Regression curves
-
-            numIt = b.ReadInt32
-            numValidStd = b.ReadInt32
-            For I = 0 To numIt
-                TheRegression(I).Rsquare = b.ReadDouble
-                TheRegression(I).MeanSq = b.ReadDouble
-                TheRegression(I).maxOD = b.ReadDouble
-                TheRegression(I).Slope = b.ReadDouble
-                TheRegression(I).IC50 = b.ReadDouble
-            Next
-
-
-            FormMain.TextBoxLayOutName.Text = StripFileName(FormatOpen, False)
-            FormMain.TextBoxODFileName.Text = StripFileName(ODOpen, False)
-            ' "None" marks an analysis saved without a names file, and is shown as is rather than
-            ' as a path.
-            If NamesOpen = "None" Then
-                FormMain.TextBoxNamesFileName.Text = "None"
-            Else
-                FormMain.TextBoxNamesFileName.Text = StripFileName(NamesOpen, False)
-            End If
-            FormMain.TextBoxLowTol.Text = lowTol
-            FormMain.TextBoxHiTol.Text = hiTol
-            ' CVcutOff is a fraction and is shown as a percentage, so 0.15 appears as 15.
-            FormMain.TextBoxCVTol.Text = CVcutOff * 100
-
-            FormatRead = True
-            ODRead = True
-            ' All four flags are set as if each input had been opened separately. NamesRead is set
-            ' even when the names file is "None", so sample names go into the window title.
-            NamesRead = True
-            CurveFitted = True
-
-            ' These recompute the blank, sample and standard results from the loaded wells and
-            ' curves before the first sample and plate are shown.
-            getBlank()
-            getSampleResults()
-            getStdResults()
-            ShowStdStats()
-            showSample(0)
-            showPlate(3)
-            b.Close()
+                ' These recompute the blank, sample and standard results from the loaded wells and
+                ' curves before the first sample and plate are shown.
+                getBlank()
+                getSampleResults()
+                getStdResults()
+                ShowStdStats()
+                showSample(0)
+                showPlate(3)
+            Finally
+                b.Close()
+            End Try
 
         End If
 

@@ -267,51 +267,54 @@ Partial Module Dramelio
             FormMain.Text = Version
             Dim fname As String = FormMain.OpenFileDialog1.FileName
             Dim fo As BinaryReader = New BinaryReader(New FileStream(fname, FileMode.Open))
-            Dim j, c As Integer
-            ' Fields are read in a fixed binary order. Any change here must match the writer of
-            ' .ALO files exactly.
-            FormatOpen = fo.ReadString
-            hiTol = fo.ReadDouble()
-            lowTol = fo.ReadDouble()
-            CVcutOff = fo.ReadDouble()
-            stdName = fo.ReadString()
-            numSamples = fo.ReadInt32()
-            StdC.nReps = fo.ReadInt32()
-            StdC.nWells = fo.ReadInt32()
-            StdC.Dilution1 = CSng(fo.ReadDouble())
-            StdC.DilutionFactor = fo.ReadDouble()
-            ConcStdUndil = fo.ReadDouble()
-            ReDim StdC.Locations(StdC.nReps * StdC.nWells - 1)
-            For c = 1 To StdC.nReps
-                For i = 1 To StdC.nWells
-                    StdC.Locations(i - 1 + (c - 1) * StdC.nWells) = fo.ReadInt32()
-                Next
-            Next
-
-            BlankC.nReps = fo.ReadInt32()
-            BlankC.nWells = fo.ReadInt32()
-            ' Blank locations are sized to 24 regardless of the counts, so blank nReps * nWells
-            ' must not exceed 24.
-            ReDim BlankC.Locations(23)
-            For c = 1 To BlankC.nReps
-                For i = 1 To BlankC.nWells
-                    BlankC.Locations(i - 1 + (c - 1) * BlankC.nWells) = fo.ReadInt32()
-                Next
-            Next
-
-            For c = 1 To numSamples
-                SampleC(c - 1).nReps = fo.ReadInt32()
-                SampleC(c - 1).nWells = fo.ReadInt32()
-                SampleC(c - 1).Dilution1 = fo.ReadDouble()
-                SampleC(c - 1).DilutionFactor = fo.ReadDouble()
-                ReDim SampleC(c - 1).Locations(SampleC(c - 1).nReps * SampleC(c - 1).nWells - 1)
-                For i = 1 To SampleC(c - 1).nReps
-                    For j = 1 To SampleC(c - 1).nWells
-                        SampleC(c - 1).Locations(j - 1 + (i - 1) * SampleC(c - 1).nWells) = fo.ReadInt32()
+            Try
+                Dim j, c As Integer
+                ' Fields are read in a fixed binary order. Any change here must match the writer of
+                ' .ALO files exactly.
+                FormatOpen = fo.ReadString
+                hiTol = fo.ReadDouble()
+                lowTol = fo.ReadDouble()
+                CVcutOff = fo.ReadDouble()
+                stdName = fo.ReadString()
+                numSamples = fo.ReadInt32()
+                StdC.nReps = fo.ReadInt32()
+                StdC.nWells = fo.ReadInt32()
+                StdC.Dilution1 = CSng(fo.ReadDouble())
+                StdC.DilutionFactor = fo.ReadDouble()
+                ConcStdUndil = fo.ReadDouble()
+                ReDim StdC.Locations(StdC.nReps * StdC.nWells - 1)
+                For c = 1 To StdC.nReps
+                    For i = 1 To StdC.nWells
+                        StdC.Locations(i - 1 + (c - 1) * StdC.nWells) = fo.ReadInt32()
                     Next
                 Next
-            Next
-            fo.Close()
+
+                BlankC.nReps = fo.ReadInt32()
+                BlankC.nWells = fo.ReadInt32()
+                ' Blank locations are sized to 24 regardless of the counts, so blank nReps * nWells
+                ' must not exceed 24.
+                ReDim BlankC.Locations(23)
+                For c = 1 To BlankC.nReps
+                    For i = 1 To BlankC.nWells
+                        BlankC.Locations(i - 1 + (c - 1) * BlankC.nWells) = fo.ReadInt32()
+                    Next
+                Next
+
+                For c = 1 To numSamples
+                    SampleC(c - 1).nReps = fo.ReadInt32()
+                    SampleC(c - 1).nWells = fo.ReadInt32()
+                    SampleC(c - 1).Dilution1 = fo.ReadDouble()
+                    SampleC(c - 1).DilutionFactor = fo.ReadDouble()
+                    ReDim SampleC(c - 1).Locations(SampleC(c - 1).nReps * SampleC(c - 1).nWells - 1)
+                    For i = 1 To SampleC(c - 1).nReps
+                        For j = 1 To SampleC(c - 1).nWells
+                            SampleC(c - 1).Locations(j - 1 + (i - 1) * SampleC(c - 1).nWells) = fo.ReadInt32()
+                        Next
+                    Next
+                Next
+            Finally
+                fo.Close()
+            End Try
             FormMain.TextBoxLayOutName.Text = StripFileName(fname, False)
             FormMain.TextBoxODFileName.Text = ""
             FormMain.TextBoxNamesFileName.Text = ""
@@ -367,51 +370,57 @@ Partial Module Dramelio
             FormMain.Text = "DRAMELIO 3.2 " & StripFileName(fname, False)
             ODOpen = fname
             Dim sr As StreamReader = New StreamReader(fname)
-            l = 0
-            maxPlate = 0
-            ' These start values assume every OD lies between 0 and 100.
-            minPlate = 100
-            Do While sr.Peek <> -1
-                ' change semicolon to , if qPcr.
-                s = sr.ReadLine()
-                ' A semicolon marks a decimal-comma export. Commas must become dots before
-                ' semicolons become commas, or the field separators would turn into decimal
-                ' points.
-                If InStr(s, ";") > 0 Then
-                    s = s.Replace(",", ".")
-                    s = s.Replace(";", ",")
-                End If
-                s = s.Replace(",", Chr(9))
-                ' Each line is one plate row of at least 12 fields, and the well index is row * 12
-                ' + column. More than 8 lines runs past TheWells.
-                E2 = s.Split(Chr(9))
-                For i = 0 To 11
-                    ' Only the first character is tested. A field starting with a minus sign or a
-                    ' space counts as non-numeric, so the well is excluded with the 9.999 marker.
-                    If IsNumeric(E2(i)(0)) Then
-                        ' Readings of 9.999 and above are treated as saturated. They are kept as
-                        ' 9.999, excluded, and left out of the plate minimum and maximum.
-                        If Math.Round(CSng(E2(i)), 3) >= 9.999 Then
+            Try
+                l = 0
+                maxPlate = 0
+                ' These start values assume every OD lies between 0 and 100.
+                minPlate = 100
+                Do While sr.Peek <> -1
+                    ' change semicolon to , if qPcr.
+                    s = sr.ReadLine()
+                    ' A blank line takes no plate row.
+                    If Trim(s) = "" Then Continue Do
+                    ' A semicolon marks a decimal-comma export. Commas must become dots before
+                    ' semicolons become commas, or the field separators would turn into decimal
+                    ' points.
+                    If InStr(s, ";") > 0 Then
+                        s = s.Replace(",", ".")
+                        s = s.Replace(";", ",")
+                    End If
+                    s = s.Replace(",", Chr(9))
+                    ' Each line is one plate row of at least 12 fields, and the well index is row * 12
+                    ' + column. More than 8 lines runs past TheWells.
+                    E2 = s.Split(Chr(9))
+                    For i = 0 To 11
+                        ' Only the first character is tested. A field starting with a minus sign or a
+                        ' space, or an empty one, counts as non-numeric, so the well is excluded with
+                        ' the 9.999 marker.
+                        If IsNumeric(Left(E2(i), 1)) Then
+                            ' Readings of 9.999 and above are treated as saturated. They are kept as
+                            ' 9.999, excluded, and left out of the plate minimum and maximum.
+                            If Math.Round(CSng(E2(i)), 3) >= 9.999 Then
+                                TheWells(l * 12 + i).OD = 9.999
+                                TheWells(l * 12 + i).Included = False
+                            Else
+                                TheWells(l * 12 + i).OD = Math.Round(CSng(E2(i)), 3)
+                                TheWells(l * 12 + i).Included = True
+                                If TheWells(l * 12 + i).OD < minPlate Then minPlate = TheWells(l * 12 + i).OD
+                                If TheWells(l * 12 + i).OD > maxPlate Then maxPlate = TheWells(l * 12 + i).OD
+                            End If
+                        Else
                             TheWells(l * 12 + i).OD = 9.999
                             TheWells(l * 12 + i).Included = False
-                        Else
-                            TheWells(l * 12 + i).OD = Math.Round(CSng(E2(i)), 3)
-                            TheWells(l * 12 + i).Included = True
-                            If TheWells(l * 12 + i).OD < minPlate Then minPlate = TheWells(l * 12 + i).OD
-                            If TheWells(l * 12 + i).OD > maxPlate Then maxPlate = TheWells(l * 12 + i).OD
                         End If
-                    Else
-                        TheWells(l * 12 + i).OD = 9.999
-                        TheWells(l * 12 + i).Included = False
-                    End If
-                    s = TheWells(l * 12 + i).OD
-                Next
-                l = l + 1
-            Loop
-            ' Widening by 0.00001 keeps the extreme wells strictly inside minPlate..maxPlate.
-            maxPlate = maxPlate + 0.00001
-            minPlate = minPlate - 0.00001
-            sr.Close()
+                        s = TheWells(l * 12 + i).OD
+                    Next
+                    l = l + 1
+                Loop
+                ' Widening by 0.00001 keeps the extreme wells strictly inside minPlate..maxPlate.
+                maxPlate = maxPlate + 0.00001
+                minPlate = minPlate - 0.00001
+            Finally
+                sr.Close()
+            End Try
             ' The curve is fitted from the new ODs before names and statistics are shown.
             CurveFit.FitFPL()
 
@@ -454,12 +463,15 @@ Partial Module Dramelio
             Dim fname As String = FormMain.OpenFileDialog1.FileName
             NamesOpen = fname
             Dim sr As StreamReader = New StreamReader(fname)
-            j = 0
-            Do While sr.Peek <> -1
-                TheSamRes(j).Name = sr.ReadLine()
-                j = j + 1
-            Loop
-            sr.Close()
+            Try
+                j = 0
+                Do While sr.Peek <> -1
+                    TheSamRes(j).Name = sr.ReadLine()
+                    j = j + 1
+                Loop
+            Finally
+                sr.Close()
+            End Try
             ' A count mismatch only warns, and names are still used in file order. More than 96
             ' lines overflow TheSamRes.
             If j <> numSamples Then MsgBox("Number of Names from File does not Correspond" & vbCrLf & _
@@ -565,8 +577,8 @@ Partial Module Dramelio
     Public Sub getNames()
         Dim r, c, s, Loc As Integer
         Dim si, su As String
-        ' Only the first nWells blank locations are named.
-        For c = 0 To BlankC.nWells - 1
+        ' Every blank replicate's wells are named, as getBlank reads them.
+        For c = 0 To BlankC.nReps * BlankC.nWells - 1
             si = ""
             If c < 9 Then si = "0"
             TheWells(BlankC.Locations(c)).Name = "Blank" & si & CStr(c + 1)

@@ -140,7 +140,7 @@ Partial Class FormMain
         '
         Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewToolStripMenuItem, Me.OpenLayOutToolStripMenuItem, Me.OpenODValuesToolStripMenuItem, Me.OpenNamesToolStripMenuItem, Me.OpenDramelioFileToolStripMenuItem, Me.SaveDramelioFileToolStripMenuItem, Me.SaveExcelResultsToolStripMenuItem, Me.MergeDramelioFilesToolStripMenuItem, Me.QuitApplicationToolStripMenuItem})
         Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
-        Me.FileToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
+        Me.FileToolStripMenuItem.ShortcutKeys = System.Windows.Forms.Keys.None
         Me.FileToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
         Me.FileToolStripMenuItem.Text = "File"
         '

@@ -14,113 +14,116 @@ Partial Module MergeMain
 
         'open the ARES batch file
         br = New BinaryReader(New FileStream(FileName, FileMode.Open))
+        Try
 
-        'ARES batch file has same data as a batch template, but then some more things needed
-        'to create ARES sample template
-        FormatOpen = br.ReadString
-        ' Fields must be read in exactly the order they were written; the file has no markers.
-        hiTol = br.ReadDouble()
-        lowTol = br.ReadDouble()
-        CVcutOff = br.ReadDouble()
-        stdName = br.ReadString()
-        numSamples = br.ReadInt32()
-        ' Checked against both arrays before they are indexed by sample number below.
-        If numSamples < 0 OrElse numSamples > SampleC.Length OrElse numSamples > TheSamRes.Length Then
-            br.Close()
-            Throw New InvalidDataException("The batch file holds an invalid number of samples.")
-        End If
+            'ARES batch file has same data as a batch template, but then some more things needed
+            'to create ARES sample template
+            FormatOpen = br.ReadString
+            ' Fields must be read in exactly the order they were written; the file has no markers.
+            hiTol = br.ReadDouble()
+            lowTol = br.ReadDouble()
+            CVcutOff = br.ReadDouble()
+            stdName = br.ReadString()
+            numSamples = br.ReadInt32()
+            ' Checked against both arrays before they are indexed by sample number below.
+            If numSamples < 0 OrElse numSamples > SampleC.Length OrElse numSamples > TheSamRes.Length Then
+                br.Close()
+                Throw New InvalidDataException("The batch file holds an invalid number of samples.")
+            End If
 
-        StdC.nReps = br.ReadInt32()
-        StdC.nWells = br.ReadInt32()
-        StdC.Dilution1 = CSng(br.ReadDouble())
-        StdC.DilutionFactor = br.ReadDouble()
-        ConcStdUndil = br.ReadDouble()
+            StdC.nReps = br.ReadInt32()
+            StdC.nWells = br.ReadInt32()
+            StdC.Dilution1 = CSng(br.ReadDouble())
+            StdC.DilutionFactor = br.ReadDouble()
+            ConcStdUndil = br.ReadDouble()
 
-        ReDim StdC.Locations(LocationCount(br, StdC.nReps, StdC.nWells) - 1)
-        For i1 = 1 To StdC.nReps
-            For i2 = 1 To StdC.nWells
-                ' Replicates are stored one after another: with nWells 4, rep 2, well 3 goes to
-                ' index 6.
-                StdC.Locations(i2 - 1 + (i1 - 1) * StdC.nWells) = br.ReadInt32()
-            Next
-        Next
-
-        BlankC.nReps = br.ReadInt32()
-        BlankC.nWells = br.ReadInt32()
-
-        ReDim BlankC.Locations(LocationCount(br, BlankC.nReps, BlankC.nWells) - 1)
-        For i1 = 1 To BlankC.nReps
-            For i2 = 1 To BlankC.nWells
-                BlankC.Locations(i2 - 1 + (i1 - 1) * BlankC.nWells) = br.ReadInt32
-            Next
-        Next
-
-        For isamp = 1 To numSamples
-
-            SampleC(isamp - 1).nReps = br.ReadInt32()
-            SampleC(isamp - 1).nWells = br.ReadInt32()
-            SampleC(isamp - 1).Dilution1 = br.ReadDouble()
-            SampleC(isamp - 1).DilutionFactor = br.ReadDouble()
-
-            ReDim SampleC(isamp - 1).Locations(LocationCount(br, SampleC(isamp - 1).nReps, SampleC(isamp - 1).nWells) - 1)
-
-            For i1 = 1 To SampleC(isamp - 1).nReps
-                For i2 = 1 To SampleC(isamp - 1).nWells
-                    SampleC(isamp - 1).Locations(i2 - 1 + (i1 - 1) * SampleC(isamp - 1).nWells) = br.ReadInt32
+            ReDim StdC.Locations(LocationCount(br, StdC.nReps, StdC.nWells) - 1)
+            For i1 = 1 To StdC.nReps
+                For i2 = 1 To StdC.nWells
+                    ' Replicates are stored one after another: with nWells 4, rep 2, well 3 goes to
+                    ' index 6.
+                    StdC.Locations(i2 - 1 + (i1 - 1) * StdC.nWells) = br.ReadInt32()
                 Next
             Next
 
-        Next
+            BlankC.nReps = br.ReadInt32()
+            BlankC.nWells = br.ReadInt32()
 
-        NamesOpen = br.ReadString
+            ReDim BlankC.Locations(LocationCount(br, BlankC.nReps, BlankC.nWells) - 1)
+            For i1 = 1 To BlankC.nReps
+                For i2 = 1 To BlankC.nWells
+                    BlankC.Locations(i2 - 1 + (i1 - 1) * BlankC.nWells) = br.ReadInt32
+                Next
+            Next
 
-        For isamp = 1 To numSamples
-            TheSamRes(isamp - 1).Name = br.ReadString
-        Next
+            For isamp = 1 To numSamples
 
-        ODOpen = br.ReadString
+                SampleC(isamp - 1).nReps = br.ReadInt32()
+                SampleC(isamp - 1).nWells = br.ReadInt32()
+                SampleC(isamp - 1).Dilution1 = br.ReadDouble()
+                SampleC(isamp - 1).DilutionFactor = br.ReadDouble()
 
-        maxPlate = 0
-        ' Starts at 100 so any lower reading replaces it.
-        minPlate = 100
+                ReDim SampleC(isamp - 1).Locations(LocationCount(br, SampleC(isamp - 1).nReps, SampleC(isamp - 1).nWells) - 1)
 
-        For i = 0 To 95
-            TheWells(i).Name = br.ReadString()
-            TheWells(i).Name2 = br.ReadString()
-            TheWells(i).Dilution = br.ReadDouble
-            TheWells(i).OD = br.ReadDouble
-            TheWells(i).Included = br.ReadBoolean
-            TheWells(i).Concentration = br.ReadDouble()
-            ' Readings of 9.998 or more are kept out of the maximum but still count toward the
-            ' minimum.
-            If TheWells(i).OD > maxPlate And TheWells(i).OD < 9.998 Then
-                maxPlate = TheWells(i).OD
+                For i1 = 1 To SampleC(isamp - 1).nReps
+                    For i2 = 1 To SampleC(isamp - 1).nWells
+                        SampleC(isamp - 1).Locations(i2 - 1 + (i1 - 1) * SampleC(isamp - 1).nWells) = br.ReadInt32
+                    Next
+                Next
+
+            Next
+
+            NamesOpen = br.ReadString
+
+            For isamp = 1 To numSamples
+                TheSamRes(isamp - 1).Name = br.ReadString
+            Next
+
+            ODOpen = br.ReadString
+
+            maxPlate = 0
+            ' Starts at 100 so any lower reading replaces it.
+            minPlate = 100
+
+            For i = 0 To 95
+                TheWells(i).Name = br.ReadString()
+                TheWells(i).Name2 = br.ReadString()
+                TheWells(i).Dilution = br.ReadDouble
+                TheWells(i).OD = br.ReadDouble
+                TheWells(i).Included = br.ReadBoolean
+                TheWells(i).Concentration = br.ReadDouble()
+                ' Readings of 9.998 or more are kept out of the maximum but still count toward the
+                ' minimum.
+                If TheWells(i).OD > maxPlate And TheWells(i).OD < 9.998 Then
+                    maxPlate = TheWells(i).OD
+                End If
+                If TheWells(i).OD < minPlate Then
+                    minPlate = TheWells(i).OD
+                End If
+            Next
+            ' Widening by 0.00001 puts the extreme readings strictly inside the range.
+            maxPlate = maxPlate + 0.00001
+            minPlate = minPlate - 0.00001
+
+            numIt = br.ReadInt32()
+            numValidStd = br.ReadInt32()
+            ' A numIt of -1 means no curve-fit results, and the loop below then runs zero times; the
+            ' loop is inclusive, so numIt must stay below TheRegression.Length.
+            If numIt < -1 OrElse numIt >= TheRegression.Length Then
+                br.Close()
+                Throw New InvalidDataException("The batch file holds an invalid number of curve-fit results.")
             End If
-            If TheWells(i).OD < minPlate Then
-                minPlate = TheWells(i).OD
-            End If
-        Next
-        ' Widening by 0.00001 puts the extreme readings strictly inside the range.
-        maxPlate = maxPlate + 0.00001
-        minPlate = minPlate - 0.00001
 
-        numIt = br.ReadInt32()
-        numValidStd = br.ReadInt32()
-        ' A numIt of -1 means no curve-fit results, and the loop below then runs zero times; the
-        ' loop is inclusive, so numIt must stay below TheRegression.Length.
-        If numIt < -1 OrElse numIt >= TheRegression.Length Then
+            For i = 0 To numIt
+                TheRegression(i).Rsquare = br.ReadDouble()
+                TheRegression(i).MeanSq = br.ReadDouble()
+                TheRegression(i).maxOD = br.ReadDouble()
+                TheRegression(i).Slope = br.ReadDouble()
+                TheRegression(i).IC50 = br.ReadDouble()
+            Next
+        Finally
             br.Close()
-            Throw New InvalidDataException("The batch file holds an invalid number of curve-fit results.")
-        End If
-
-        For i = 0 To numIt
-            TheRegression(i).Rsquare = br.ReadDouble()
-            TheRegression(i).MeanSq = br.ReadDouble()
-            TheRegression(i).maxOD = br.ReadDouble()
-            TheRegression(i).Slope = br.ReadDouble()
-            TheRegression(i).IC50 = br.ReadDouble()
-        Next
-        br.Close()
+        End Try
 
         'set box on main tab to name of template name
         With FormMain

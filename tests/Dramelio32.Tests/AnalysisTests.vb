@@ -62,9 +62,13 @@ Public Class AnalysisTests
 
     <Test>
     Public Sub UnusableReadingsAndWellsOutOfRangeAreExcludedOrCoded()
-        OpenPlate(New Dictionary(Of Integer, String) From {{70, "10.5"}, {71, "n/a"}, {StdWell(0, 7), "0.110"}})
+        Dim Changes As New Dictionary(Of Integer, String) From {{70, "10.5"}, {71, "n/a"}, {72, ""}, {StdWell(0, 7), "0.110"}}
+        Dim Plate As String = WritePlate(OpenPlate(Changes), Readings(Changes))
+        ' Blank lines between the rows take no row.
+        File.WriteAllText(Plate, File.ReadAllText(Plate).Replace(vbLf, vbLf & vbLf))
+        Ui.Run(Sub() F.OpenODValuesToolStripMenuItem.PerformClick(), Plate)
         Assert.That(TheWells(70).OD, [Is].EqualTo(9.999))
-        Assert.That(TheWells(70).Included Or TheWells(71).Included, [Is].False)
+        Assert.That(TheWells(70).Included Or TheWells(71).Included Or TheWells(72).Included, [Is].False)
         Assert.That(TheWells(StdWell(0, 7)).Included, [Is].False)
         Assert.That(TheWells(StdWell(1, 7)).Included, [Is].True)
         Assert.That(numValidStd, [Is].EqualTo(15))
