@@ -1,4 +1,4 @@
-﻿Public Class FormSample
+Public Class FormSample
 
     Private Sub FormSample_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Assigning these boxes fires their TextChanged handlers, so loading and every navigation
