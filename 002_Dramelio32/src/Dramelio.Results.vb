@@ -115,17 +115,17 @@ Partial Module Dramelio
 
         Dim cont() As Control, contC() As Control
 
+        Dim contDil() As Control
+
         Dim contOD() As Control
 
-        Dim contCV() As Control
+        Dim contODCV() As Control
 
         Dim contConc() As Control
 
-        Dim contRowGoes() As Control
+        Dim contConcCV() As Control
 
         Dim contW() As Control
-
-        Dim contO() As Control
 
         Dim I, J As Integer
 
@@ -174,61 +174,60 @@ Partial Module Dramelio
 
             ' Row boxes are TextBox49 to 108 and 115 to 126. TextBox109 to 114 are skipped because
             ' they hold the sample-wide values below. This search includes nested controls.
-            contOD = FormSampleSel.Controls.Find("TextBox" + (48 + I).ToString, True)
-            contCV = FormSampleSel.Controls.Find("TextBox" + (60 + I).ToString, True)
-            contConc = FormSampleSel.Controls.Find("TextBox" + (72 + I).ToString, True)
-            contRowGoes = FormSampleSel.Controls.Find("TextBox" + (84 + I).ToString, True)
-            contW = FormSampleSel.Controls.Find("TextBox" + (96 + I).ToString, True)
-            contO = FormSampleSel.Controls.Find("TextBox" + (114 + I).ToString, True)
+            contDil = FormSampleSel.Controls.Find("TextBox" + (48 + I).ToString, True)
+            contOD = FormSampleSel.Controls.Find("TextBox" + (60 + I).ToString, True)
+            contODCV = FormSampleSel.Controls.Find("TextBox" + (72 + I).ToString, True)
+            contConc = FormSampleSel.Controls.Find("TextBox" + (84 + I).ToString, True)
+            contConcCV = FormSampleSel.Controls.Find("TextBox" + (96 + I).ToString, True)
+            contW = FormSampleSel.Controls.Find("TextBox" + (114 + I).ToString, True)
 
             If I <= SampleC(SampleNumber).nWells Then
 
+                contDil(0).Visible = True
                 contOD(0).Visible = True
-                contCV(0).Visible = True
+                contODCV(0).Visible = True
                 contConc(0).Visible = True
-                contRowGoes(0).Visible = True
+                contConcCV(0).Visible = True
                 contW(0).Visible = True
-                contO(0).Visible = True
 
-                ' This box receives the dilution, not a reading. For example, Dilution1 50 and
-                ' DilutionFactor 3 give 450 for the third row. Each following box shows, in order:
-                ' mean OD, OD CV %, mean concentration, concentration CV % and OD weight.
-                contOD(0).Text = CStr(SampleC(SampleNumber).Dilution1 * SampleC(SampleNumber).DilutionFactor ^ (I - 1))
+                ' The row's dilution: for example, Dilution1 50 and DilutionFactor 3 give 450 for
+                ' the third row.
+                contDil(0).Text = CStr(SampleC(SampleNumber).Dilution1 * SampleC(SampleNumber).DilutionFactor ^ (I - 1))
 
-                contCV(0).Text = CStr(TheSamRes(SampleNumber).ODMean(I - 1))
+                contOD(0).Text = CStr(TheSamRes(SampleNumber).ODMean(I - 1))
 
-                contConc(0).Text = CStr(Round(100 * TheSamRes(SampleNumber).ODCV(I - 1), 2))
+                contODCV(0).Text = CStr(Round(100 * TheSamRes(SampleNumber).ODCV(I - 1), 2))
 
-                contRowGoes(0).Text = ConcToText(TheSamRes(SampleNumber).ConcMean(I - 1))
+                contConc(0).Text = ConcToText(TheSamRes(SampleNumber).ConcMean(I - 1))
 
-                contW(0).Text = CStr(Round(100 * TheSamRes(SampleNumber).ConcCV(I - 1), 2))
+                contConcCV(0).Text = CStr(Round(100 * TheSamRes(SampleNumber).ConcCV(I - 1), 2))
 
-                contO(0).Text = CStr(OdWeight(TheSamRes(SampleNumber).ODMean(I - 1), TheRegression(numIt).maxOD, blankValue, TheRegression(numIt).Slope, TheRegression(numIt).IC50, 3))
+                contW(0).Text = CStr(OdWeight(TheSamRes(SampleNumber).ODMean(I - 1), TheRegression(numIt).maxOD, blankValue, TheRegression(numIt).Slope, TheRegression(numIt).IC50, 3))
 
                 If TheSamRes(SampleNumber).RowGoes(I - 1) Then
-                    contCV(0).ForeColor = Color.Black
+                    contOD(0).ForeColor = Color.Black
+                    contODCV(0).ForeColor = Color.Black
                     contConc(0).ForeColor = Color.Black
-                    contRowGoes(0).ForeColor = Color.Black
                     ' A row with a concentration CV above the cut-off stays in use but its CV is
                     ' greyed. A dropped row greys every value.
                     If TheSamRes(SampleNumber).ConcCV(I - 1) > CVcutOff Then
-                        contW(0).ForeColor = Color.Gray
+                        contConcCV(0).ForeColor = Color.Gray
                     Else
-                        contW(0).ForeColor = Color.Black
+                        contConcCV(0).ForeColor = Color.Black
                     End If
                 Else
-                    contCV(0).ForeColor = Color.Gray
+                    contOD(0).ForeColor = Color.Gray
+                    contODCV(0).ForeColor = Color.Gray
                     contConc(0).ForeColor = Color.Gray
-                    contRowGoes(0).ForeColor = Color.Gray
-                    contW(0).ForeColor = Color.Gray
+                    contConcCV(0).ForeColor = Color.Gray
                 End If
             Else
+                contDil(0).Visible = False
                 contOD(0).Visible = False
-                contCV(0).Visible = False
+                contODCV(0).Visible = False
                 contConc(0).Visible = False
-                contRowGoes(0).Visible = False
+                contConcCV(0).Visible = False
                 contW(0).Visible = False
-                contO(0).Visible = False
             End If
         Next I
 
@@ -374,7 +373,7 @@ Partial Module Dramelio
         Dim b As BinaryWriter
 
         If Not ODRead Then
-            MsgBox("No Results to Save" + Chr(13) + Chr(10) + "Open OD Data First")
+            MsgBox("No Results to Save" + vbCrLf + "Open OD Data First")
             Exit Sub
         End If
         FormMain.SaveFileDialog1.Title = "Save Results"
@@ -386,7 +385,7 @@ Partial Module Dramelio
         If FormMain.SaveFileDialog1.ShowDialog = DialogResult.OK Then
             Dim p As String
             p = FormMain.SaveFileDialog1.FileName
-            FormMain.Text = "DRAMELIO 3.2 " + StripFileName(p, False)
+            FormMain.Text = Version + " " + StripFileName(p, False)
             ' FileMode.Create replaces any existing file of the same name.
             b = New BinaryWriter(New FileStream(p, FileMode.Create))
             Try
@@ -478,7 +477,7 @@ Partial Module Dramelio
 
     Public Sub saveToExcelFile()
         If Not ODRead Then
-            MsgBox("No Results to Save" + Chr(13) + Chr(10) + "Open OD Data First")
+            MsgBox("No Results to Save" + vbCrLf + "Open OD Data First")
             Exit Sub
         End If
         FormMain.SaveFileDialog1.Title = "Save Excel Results"
@@ -516,7 +515,7 @@ Partial Module Dramelio
 
             Dim p As String
             p = FormMain.OpenFileDialog1.FileName
-            FormMain.Text = "DRAMELIO 3.2 " + StripFileName(p, False)
+            FormMain.Text = Version + " " + StripFileName(p, False)
 
             b = New BinaryReader(New FileStream(p, FileMode.Open))
             Try
@@ -531,7 +530,7 @@ Partial Module Dramelio
                 ' Standard Layout
                 stdName = b.ReadString
                 numSamples = b.ReadInt32
-                Dramelio.StdC.nReps = b.ReadInt32
+                StdC.nReps = b.ReadInt32
                 StdC.nWells = b.ReadInt32
                 StdC.Dilution1 = CLng(CSng(b.ReadDouble))
                 StdC.DilutionFactor = b.ReadDouble

@@ -228,7 +228,7 @@ Partial Module Dramelio
         NamesRead = False
         CurveFitted = False
 
-        FormMain.Text = "DRAMELIO 3.2"
+        FormMain.Text = Version
         FormatOpen = ""
         ODOpen = ""
         NamesOpen = ""
@@ -354,20 +354,17 @@ Partial Module Dramelio
             Exit Sub
         End If
 
-        Dim E2() As String
-        E2 = New String(11) {}
+        Dim fields() As String
         Dim fname As String
         Dim s As String
         Dim l, i As Integer
-        Dim concplate(95) As Single
         FormMain.OpenFileDialog1.Title = "Open an OD data File"
         FormMain.OpenFileDialog1.Filter = "Comma Separated Values Files|*.csv|Text Files|*.txt"
 
         FormMain.OpenFileDialog1.FileName = ""
         If FormMain.OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            FormMain.Text = Version
             fname = FormMain.OpenFileDialog1.FileName
-            FormMain.Text = "DRAMELIO 3.2 " & StripFileName(fname, False)
+            FormMain.Text = Version & " " & StripFileName(fname, False)
             ODOpen = fname
             Dim sr As StreamReader = New StreamReader(fname)
             Try
@@ -387,22 +384,22 @@ Partial Module Dramelio
                         s = s.Replace(",", ".")
                         s = s.Replace(";", ",")
                     End If
-                    s = s.Replace(",", Chr(9))
+                    s = s.Replace(",", vbTab)
                     ' Each line is one plate row of at least 12 fields, and the well index is row * 12
                     ' + column. More than 8 lines runs past TheWells.
-                    E2 = s.Split(Chr(9))
+                    fields = s.Split(vbTab)
                     For i = 0 To 11
                         ' Only the first character is tested. A field starting with a minus sign or a
                         ' space, or an empty one, counts as non-numeric, so the well is excluded with
                         ' the 9.999 marker.
-                        If IsNumeric(Left(E2(i), 1)) Then
+                        If IsNumeric(Left(fields(i), 1)) Then
                             ' Readings of 9.999 and above are treated as saturated. They are kept as
                             ' 9.999, excluded, and left out of the plate minimum and maximum.
-                            If Math.Round(CSng(E2(i)), 3) >= 9.999 Then
+                            If Math.Round(CSng(fields(i)), 3) >= 9.999 Then
                                 TheWells(l * 12 + i).OD = 9.999
                                 TheWells(l * 12 + i).Included = False
                             Else
-                                TheWells(l * 12 + i).OD = Math.Round(CSng(E2(i)), 3)
+                                TheWells(l * 12 + i).OD = Math.Round(CSng(fields(i)), 3)
                                 TheWells(l * 12 + i).Included = True
                                 If TheWells(l * 12 + i).OD < minPlate Then minPlate = TheWells(l * 12 + i).OD
                                 If TheWells(l * 12 + i).OD > maxPlate Then maxPlate = TheWells(l * 12 + i).OD
@@ -411,7 +408,6 @@ Partial Module Dramelio
                             TheWells(l * 12 + i).OD = 9.999
                             TheWells(l * 12 + i).Included = False
                         End If
-                        s = TheWells(l * 12 + i).OD
                     Next
                     l = l + 1
                 Loop

@@ -1,8 +1,7 @@
 Public Class FormMain
     Private Sub FormMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Text = "DRAMELIO 3.2"
+        Text = Version
         Dramelio.numFilesToOpen = 0
-        Text = "DRAMELIO 3.2"
         ' The grid is the plate: 8 rows (A to H) by the 12 designer columns, so row 0..7 and col
         ' 0..11 address every well.
         DataGridView1.Rows.Add(8)

@@ -10,12 +10,10 @@ Partial Module MergeMain
         Dim xlapp As Object
         Dim sht As Object
         Dim NumSheets As Integer
-        Dim NumSheets2 As Integer
         Dim File As Integer
         Dim SName As String
         Dim Sample As Integer
         Dim s, s2, sr, sr2, z As Integer
-        Dim objMissing As Object = Reflection.Missing.Value
         Dim addsheet As Boolean
 
         Dim Fname As String = "Compil.xlsx"
@@ -33,7 +31,7 @@ Partial Module MergeMain
         ' With alerts off, SaveAs at the end overwrites an existing file of the same name without
         ' asking.
         xlapp.DisplayAlerts = False
-        wb = xlapp.Workbooks.Add(objMissing)
+        wb = xlapp.Workbooks.Add(Reflection.Missing.Value)
         Try
             NumSheets = wb.Sheets.Count
             ' The header block renames sheets by the names Sheet1 to Sheet6, so the new workbook needs
@@ -43,8 +41,7 @@ Partial Module MergeMain
                     wb.Worksheets.Add(After:=wb.Worksheets(Sample))
                 Next Sample
             End If
-            NumSheets2 = numFilesToOpen
-            For File = 1 To NumSheets2
+            For File = 1 To numFilesToOpen
                 addsheet = True
                 ' The row offsets are set only for the first file and then carry over, so each file's
                 ' rows follow the previous file's rows. Starting at 1 puts the first data row at 2,

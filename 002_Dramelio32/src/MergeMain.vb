@@ -1,6 +1,4 @@
 Imports System.IO
-Imports System.Math
-Imports System.Windows.Forms.DataVisualization.Charting
 
 Partial Module MergeMain
 
@@ -27,7 +25,6 @@ Partial Module MergeMain
             numSamples = br.ReadInt32()
             ' Checked against both arrays before they are indexed by sample number below.
             If numSamples < 0 OrElse numSamples > SampleC.Length OrElse numSamples > TheSamRes.Length Then
-                br.Close()
                 Throw New InvalidDataException("The batch file holds an invalid number of samples.")
             End If
 
@@ -110,7 +107,6 @@ Partial Module MergeMain
             ' A numIt of -1 means no curve-fit results, and the loop below then runs zero times; the
             ' loop is inclusive, so numIt must stay below TheRegression.Length.
             If numIt < -1 OrElse numIt >= TheRegression.Length Then
-                br.Close()
                 Throw New InvalidDataException("The batch file holds an invalid number of curve-fit results.")
             End If
 
@@ -149,8 +145,6 @@ Partial Module MergeMain
         getBlank()
         getSampleResults()
         getStdResults()
-
-        br.Close()
 
     End Sub
 
