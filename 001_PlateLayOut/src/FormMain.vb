@@ -3,7 +3,7 @@ Option Explicit On
 Imports PlateLayOut.LayOutMain
 Imports System.IO
 Public Class FormMain
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i, idxRow, idxCol As Integer
 
         'Initialize Blank
@@ -320,7 +320,7 @@ Public Class FormMain
         'Check if blank needs to be redefined
 
         Dim nWellsDataGrid As Integer
-        nWellsDataGrid = (DataGridView1.SelectedCells.Count)
+        nWellsDataGrid = DataGridView1.SelectedCells.Count
         ' With nothing selected the bound is -1, which gives an empty array; the count check exits
         ' before it is indexed.
         Dim WellListDataGrid(nWellsDataGrid - 1) As Integer
@@ -369,7 +369,7 @@ Public Class FormMain
 
             For i = 0 To nWellsDataGrid - 1
                 BlankC.Locations(i) = WellListDataGrid(i)
-                LocStr = LocStr & CInt(WellListDataGrid(i)) & " "
+                LocStr = LocStr & WellListDataGrid(i) & " "
             Next
 
         Else
@@ -377,7 +377,7 @@ Public Class FormMain
             ' loop, so the offset stays fixed while copying.
             For i = 0 To nWellsDataGrid - 1
                 BlankC.Locations(BlankC.nWells + i) = WellListDataGrid(i)
-                LocStr = LocStr & CInt(WellListDataGrid(i)) & " "
+                LocStr = LocStr & WellListDataGrid(i) & " "
             Next
             BlankC.nWells = BlankC.nWells + nWellsDataGrid
         End If
@@ -389,7 +389,7 @@ Public Class FormMain
     Private Sub defStandard()
 
         Dim nWellsDataGrid As Integer
-        nWellsDataGrid = (DataGridView1.SelectedCells.Count)
+        nWellsDataGrid = DataGridView1.SelectedCells.Count
         Dim WellListDataGrid(nWellsDataGrid - 1) As Integer
 
         Dim i, sFor As Integer
@@ -398,7 +398,7 @@ Public Class FormMain
         Dim LocStr As String
 
         ' Index + 1 is the replicate count, as in defSample.
-        Dim nRepsLocal As Integer = (ListBoxStdReplics.SelectedIndex) + 1
+        Dim nRepsLocal As Integer = ListBoxStdReplics.SelectedIndex + 1
 
         If nWellsDataGrid < 4 Then
             MessageBox.Show("Select at least four Wells", "Warning")
@@ -498,7 +498,7 @@ Public Class FormMain
 
                 If nWellsDataGrid <> StdC.nWells Then
 
-                    MessageBox.Show("Standard replicate length is" & Chr(13) & "different from previously defined", "Warning")
+                    MessageBox.Show("Standard replicate length is" & vbCr & "different from previously defined", "Warning")
                     ' Undo the increment made before the loop so this replicate can be selected
                     ' again.
                     StdC.nReps = StdC.nReps - 1
@@ -510,7 +510,7 @@ Public Class FormMain
                 StdC.Locations(i + StdC.nWells * (StdC.nReps - 1)) = WellListDataGrid(i)
 
             End If
-            LocStr = LocStr & CInt(WellListDataGrid(i)) & " "
+            LocStr = LocStr & WellListDataGrid(i) & " "
 
         Next
 
@@ -521,7 +521,7 @@ Public Class FormMain
 
     Private Sub defSample()
         Dim nWellsDataGrid As Integer
-        nWellsDataGrid = (DataGridView1.SelectedCells.Count)
+        nWellsDataGrid = DataGridView1.SelectedCells.Count
         Dim WellListDataGrid(nWellsDataGrid - 1) As Integer
 
         Dim i As Integer
@@ -530,7 +530,7 @@ Public Class FormMain
         Dim LocStr As String
         ' List index 0 to 3 maps to Singlet through Quadruplicate, so index + 1 is the replicate
         ' count; "Duplicate" gives 2.
-        Dim sRep As Integer = (ListBoxSampleReplics.SelectedIndex) + 1
+        Dim sRep As Integer = ListBoxSampleReplics.SelectedIndex + 1
 
         If nWellsDataGrid < 1 Then
             MessageBox.Show("Select at least one Well", "Warning")
@@ -622,7 +622,7 @@ Public Class FormMain
             Else
                 ' Same length or fill in subsequent reps
                 If nWellsDataGrid <> SampleC(numSamples - 1).nWells Then
-                    MessageBox.Show("Stample replicate length is" & Chr(13) & "different from previously defined", "Warning")
+                    MessageBox.Show("Stample replicate length is" & vbCr & "different from previously defined", "Warning")
                     ' Undo the replicate increment.
                     SampleC(numSamples - 1).nReps = SampleC(numSamples - 1).nReps - 1
                     Exit Sub
@@ -634,7 +634,7 @@ Public Class FormMain
                 End If
             End If
 
-            LocStr = LocStr & CInt(WellListDataGrid(i)) & " "
+            LocStr = LocStr & WellListDataGrid(i) & " "
         Next
 
         Call refreshWells()
@@ -729,7 +729,7 @@ Public Class FormMain
 
                 For i As Integer = 1 To StdC.nReps
                     For j As Integer = 1 To StdC.nWells
-                        StdC.Locations(j - 1 + (i - 1) * StdC.nWells) = CInt(fileLOAD.ReadInt32)
+                        StdC.Locations(j - 1 + (i - 1) * StdC.nWells) = fileLOAD.ReadInt32
                         ' Marking the wells used keeps the define routines from assigning them again.
                         TheWells(StdC.Locations(j - 1 + (i - 1) * StdC.nWells)).WellUsed = True
                     Next
@@ -742,7 +742,7 @@ Public Class FormMain
 
                 For i As Integer = 1 To BlankC.nReps
                     For j As Integer = 1 To BlankC.nWells
-                        BlankC.Locations(j - 1 + (i - 1) * BlankC.nWells) = CInt(fileLOAD.ReadInt32)
+                        BlankC.Locations(j - 1 + (i - 1) * BlankC.nWells) = fileLOAD.ReadInt32
                         TheWells(BlankC.Locations(j - 1 + (i - 1) * BlankC.nWells)).WellUsed = True
                     Next
                 Next
@@ -764,7 +764,7 @@ Public Class FormMain
 
                     For i As Integer = 1 To SampleC(k - 1).nReps
                         For j As Integer = 1 To SampleC(k - 1).nWells
-                            SampleC(k - 1).Locations(j - 1 + (i - 1) * SampleC(k - 1).nWells) = CInt(fileLOAD.ReadInt32)
+                            SampleC(k - 1).Locations(j - 1 + (i - 1) * SampleC(k - 1).nWells) = fileLOAD.ReadInt32
                             TheWells(SampleC(k - 1).Locations(j - 1 + (i - 1) * SampleC(k - 1).nWells)).WellUsed = True
                         Next
                     Next
@@ -888,47 +888,47 @@ Public Class FormMain
                 fileSave.Write(CDbl(hiTol))
                 fileSave.Write(CDbl(lowTol))
                 fileSave.Write(CDbl(CVcutOff))
-                fileSave.Write(CStr(stdName))
+                fileSave.Write(stdName)
 
                 'Save number of Replicates and Wells etc.
-                fileSave.Write(CInt(SampleNumActual))
-                fileSave.Write(CInt(StdC.nReps))
-                fileSave.Write(CInt(StdC.nWells))
+                fileSave.Write(SampleNumActual)
+                fileSave.Write(StdC.nReps)
+                fileSave.Write(StdC.nWells)
 
                 fileSave.Write(CDbl(StdC.Dilution1))
                 fileSave.Write(CDbl(StdC.DilutionFactor))
                 fileSave.Write(CDbl(ConcStdUndil))
 
                 'Standard
-                For i = 1 To CInt(StdC.nReps)
-                    For j = 1 To CInt(StdC.nWells)
+                For i = 1 To StdC.nReps
+                    For j = 1 To StdC.nWells
                         ' Only the first replicates * wells entries of the location buffer are
                         ' written.
-                        fileSave.Write(CInt(StdC.Locations(j - 1 + (i - 1) * CInt(StdC.nWells))))
+                        fileSave.Write(StdC.Locations(j - 1 + (i - 1) * StdC.nWells))
                     Next j
                 Next i
 
                 'Blank
-                fileSave.Write(CInt(BlankC.nReps))
-                fileSave.Write(CInt(BlankC.nWells))
+                fileSave.Write(BlankC.nReps)
+                fileSave.Write(BlankC.nWells)
 
                 For i = 1 To BlankC.nReps
                     For j = 1 To BlankC.nWells
-                        fileSave.Write(CInt(BlankC.Locations(j - 1 + (i - 1) * CInt(BlankC.nWells))))
+                        fileSave.Write(BlankC.Locations(j - 1 + (i - 1) * BlankC.nWells))
                     Next j
                 Next i
 
                 'Samples
-                For k = 1 To CInt(numSamples)
+                For k = 1 To numSamples
 
-                    fileSave.Write(CInt(SampleC(k - 1).nReps))
-                    fileSave.Write(CInt(SampleC(k - 1).nWells))
+                    fileSave.Write(SampleC(k - 1).nReps)
+                    fileSave.Write(SampleC(k - 1).nWells)
                     fileSave.Write(CDbl(SampleC(k - 1).Dilution1))
                     fileSave.Write(CDbl(SampleC(k - 1).DilutionFactor))
 
                     For i = 1 To SampleC(k - 1).nReps
                         For j = 1 To SampleC(k - 1).nWells
-                            fileSave.Write(CInt(SampleC(k - 1).Locations(j - 1 + (i - 1) * CInt(SampleC(k - 1).nWells))))
+                            fileSave.Write(SampleC(k - 1).Locations(j - 1 + (i - 1) * SampleC(k - 1).nWells))
                         Next j
                     Next i
 

@@ -119,7 +119,7 @@ Module LayOutMain
         'the blanks first
         Dim tempStr As String
         Dim tempStr2 As String
-        Dim tempS3 As Integer
+        Dim firstWell As Integer
         If BlankDef Then
             For ii = 0 To BlankC.nWells - 1
                 tempStr = ""
@@ -145,11 +145,11 @@ Module LayOutMain
                         TheWells(StdC.Locations(ii + jj * StdC.nWells)).Name2 = FormMain.TextBoxStdName.Text & Chr(65 + jj)
                         ' Holds the first well of the current replicate for the arrow test below.
                         ' It is reset at each replicate start.
-                        tempS3 = StdC.Locations(ii + jj * StdC.nWells)
+                        firstWell = StdC.Locations(ii + jj * StdC.nWells)
                     Else
                         ' Well indexes run 12 per row, so an index under start + 12 lies on the
                         ' starting row. From start 26, well 27 shows "→" and well 38 shows "↓".
-                        If StdC.Locations(ii + jj * StdC.nWells) < tempS3 + 12 Then
+                        If StdC.Locations(ii + jj * StdC.nWells) < firstWell + 12 Then
                             TheWells(StdC.Locations(ii + jj * StdC.nWells)).Name2 = "→"
                         Else
                             TheWells(StdC.Locations(ii + jj * StdC.nWells)).Name2 = "↓"
@@ -174,9 +174,9 @@ Module LayOutMain
                         TheWells(SampleC(jj).Locations(kk + ii * SampleC(jj).nWells)).WellUsed = True
                         If kk = 0 Then
                             TheWells(SampleC(jj).Locations(kk + ii * SampleC(jj).nWells)).Name2 = "S" & tempStr2 & jj + 1 & Chr(65 + ii)
-                            tempS3 = SampleC(jj).Locations(kk + ii * SampleC(jj).nWells)
+                            firstWell = SampleC(jj).Locations(kk + ii * SampleC(jj).nWells)
                         Else
-                            If SampleC(jj).Locations(kk + ii * SampleC(jj).nWells) < tempS3 + 12 Then
+                            If SampleC(jj).Locations(kk + ii * SampleC(jj).nWells) < firstWell + 12 Then
                                 TheWells(SampleC(jj).Locations(kk + ii * SampleC(jj).nWells)).Name2 = "→"
                             Else
                                 TheWells(SampleC(jj).Locations(kk + ii * SampleC(jj).nWells)).Name2 = "↓"
