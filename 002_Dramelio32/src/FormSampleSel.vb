@@ -430,8 +430,7 @@ Partial Public Class FormSampleSel
 
     Private Sub CheckBox25_Click(sender As System.Object, e As System.EventArgs) Handles CheckBox25.Click
         ' Multiplication binds before addition, so this is Locations(0 + (nWells * 2)), the start
-        ' of the third block. With nWells = 12 that is Locations(24), and CheckBox29 reaches
-        ' Locations(28).
+        ' of the third block. With nWells = 12 that is Locations(24).
         If TheWells(SampleC(sampResNum).Locations(0 + SampleC(sampResNum).nWells * 2)).Included Then
             CheckBox25.Checked = False
             TextBox25.ForeColor = Color.Gray
@@ -448,7 +447,7 @@ Partial Public Class FormSampleSel
 
     Private Sub CheckBox26_Click(sender As System.Object, e As System.EventArgs) Handles CheckBox26.Click
         ' This uses the third-block mapping of CheckBox25 with offset 1. For this row the offset
-        ' is the box number minus 25, and the five boxes cover offsets 0 to 4.
+        ' is the box number minus 25.
         If TheWells(SampleC(sampResNum).Locations(1 + SampleC(sampResNum).nWells * 2)).Included Then
             CheckBox26.Checked = False
             TextBox26.ForeColor = Color.Gray

@@ -14,7 +14,7 @@ Partial Module MergeMain
         Dim SName As String
         Dim Sample As Integer
         Dim s, s2, sr, sr2, z As Integer
-        Dim addsheet As Boolean
+        Dim headersWritten As Boolean
 
         Dim Fname As String = "Compil.xlsx"
         FormMain.SaveFileDialog1.Title = "Save Merge Results"
@@ -42,12 +42,12 @@ Partial Module MergeMain
                 Next Sample
             End If
             For File = 1 To numFilesToOpen
-                addsheet = True
+                headersWritten = True
                 ' The row offsets are set only for the first file and then carry over, so each file's
                 ' rows follow the previous file's rows. Starting at 1 puts the first data row at 2,
                 ' under the headers.
                 If (File = 1) Then
-                    addsheet = False
+                    headersWritten = False
                     sr = 1
                     sr2 = 1
                     s2 = 1
@@ -65,7 +65,7 @@ Partial Module MergeMain
                 ' Headers are written once, sized by the first file's BlankC.nWells, StdC.nReps and
                 ' SampleC(0).nReps. A later file with more wells or replicates writes into unlabelled
                 ' columns.
-                If (addsheet = False) Then
+                If (headersWritten = False) Then
                     sht = wb.Sheets("Sheet1")
                     sht.Name = "Files"
                     sht.Cells(1, 1) = "Series #"
