@@ -450,10 +450,10 @@ Partial Module Dramelio
                 For I = 0 To 95
                     b.Write(TheWells(I).Name)
                     b.Write(TheWells(I).Name2)
-                    b.Write(CDbl(TheWells(I).Dilution))
-                    b.Write(CDbl(TheWells(I).OD))
+                    b.Write(TheWells(I).Dilution)
+                    b.Write(TheWells(I).OD)
                     b.Write(TheWells(I).Included)
-                    b.Write(CDbl(TheWells(I).Concentration))
+                    b.Write(TheWells(I).Concentration)
                 Next
 
                 ' save regression curves

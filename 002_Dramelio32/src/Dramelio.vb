@@ -79,22 +79,18 @@ Partial Module Dramelio
 
     Public Function FourPar(ByVal x As Double, ByVal Maximum As Double,
                             ByVal Minimum As Double, ByVal Slope As Double, ByVal Xmid As Double) As Double
-        Dim frc As Double
         ' Four-parameter logistic. x and Xmid must be positive for the log. At x = Xmid the result
         ' is the midpoint: Maximum 2 and Minimum 0.1 give 1.05.
-        frc = (Maximum - Minimum) / (1 + Math.Exp(Math.Log(Xmid / x) / Slope)) + Minimum
-        Return frc
+        Return (Maximum - Minimum) / (1 + Math.Exp(Math.Log(Xmid / x) / Slope)) + Minimum
     End Function
     Public Function Od2ConcFPL(ByVal OD As Single, ByVal Maximum As Double, ByVal Minimum As Double, ByVal Scal As Single, ByVal Xmid As Single) As Object
         ' Both bounds are strict. An OD at or outside them returns the string "nc" instead of a
         ' number, which is why callers receive an Object.
         If OD > Minimum And OD < Maximum Then
-            Dim d As Double
             ' Inverse of FourPar with Scal as its slope: x = Xmid * ((Maximum - Minimum) / (OD -
             ' Minimum) - 1) ^ (-Scal). With Maximum 2, Minimum 0.1 and OD 1.05 the ratio is 2 and
             ' the log is 0, so the result is exactly Xmid.
-            d = Math.Exp(Math.Log(Xmid) - Math.Log((Maximum - Minimum) / (OD - Minimum) - 1) * Scal)
-            Od2ConcFPL = d
+            Od2ConcFPL = Math.Exp(Math.Log(Xmid) - Math.Log((Maximum - Minimum) / (OD - Minimum) - 1) * Scal)
         Else
             Od2ConcFPL = "nc"
         End If
@@ -134,7 +130,7 @@ Partial Module Dramelio
             ' Gaussian weight in log-concentration around ecx, scaled to 1..100 by the rounding
             ' below. A well whose concentration equals ecx gets 100, and the weight falls faster
             ' as |Slope| / Adj gets smaller.
-            OdWeight = Math.Exp(-0.5 * Math.Pow(Math.Log(lcx / (ecx)), 2) / ((Math.Abs(Slope) / Adj))) * 99
+            OdWeight = Math.Exp(-0.5 * Math.Pow(Math.Log(lcx / ecx), 2) / (Math.Abs(Slope) / Adj)) * 99
             OdWeight = Math.Round(1 + OdWeight, 0)
         End If
     End Function
