@@ -218,7 +218,7 @@ Public Class FormMain
 
     Private Sub TextBoxCV_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxCV.TextChanged
         If IsNumeric(TextBoxCV.Text) Then
-            If (((CSng(TextBoxCV.Text) > 99)) Or (CSng(TextBoxCV.Text) < 1)) Then
+            If (CSng(TextBoxCV.Text) > 99) Or (CSng(TextBoxCV.Text) < 1) Then
                 MsgBox("CV Cut-Off must be between 1 and 98")
             Else
                 ' Stored as a fraction, so 25 entered gives 0.25; readALO multiplies it back by
@@ -718,7 +718,7 @@ Public Class FormMain
                 StdC.nWells = fileLOAD.ReadInt32
 
                 ' Dilution1 is written as a double and converted back to Long here.
-                StdC.Dilution1 = CLng(CSng(fileLOAD.ReadDouble))
+                StdC.Dilution1 = CLng(fileLOAD.ReadDouble)
                 StdC.DilutionFactor = fileLOAD.ReadDouble
                 ConcStdUndil = fileLOAD.ReadDouble
 

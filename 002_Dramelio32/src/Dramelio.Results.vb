@@ -532,7 +532,7 @@ Partial Module Dramelio
                 numSamples = b.ReadInt32
                 StdC.nReps = b.ReadInt32
                 StdC.nWells = b.ReadInt32
-                StdC.Dilution1 = CLng(CSng(b.ReadDouble))
+                StdC.Dilution1 = CLng(b.ReadDouble)
                 StdC.DilutionFactor = b.ReadDouble
                 ConcStdUndil = b.ReadDouble
                 ' Locations is resized to nReps * nWells before filling, in the same replicate-major

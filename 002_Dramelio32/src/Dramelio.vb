@@ -275,7 +275,7 @@ Partial Module Dramelio
                 numSamples = fo.ReadInt32()
                 StdC.nReps = fo.ReadInt32()
                 StdC.nWells = fo.ReadInt32()
-                StdC.Dilution1 = CSng(fo.ReadDouble())
+                StdC.Dilution1 = fo.ReadDouble()
                 StdC.DilutionFactor = fo.ReadDouble()
                 ConcStdUndil = fo.ReadDouble()
                 ReDim StdC.Locations(StdC.nReps * StdC.nWells - 1)

@@ -30,7 +30,7 @@ Partial Module MergeMain
 
             StdC.nReps = br.ReadInt32()
             StdC.nWells = br.ReadInt32()
-            StdC.Dilution1 = CSng(br.ReadDouble())
+            StdC.Dilution1 = br.ReadDouble()
             StdC.DilutionFactor = br.ReadDouble()
             ConcStdUndil = br.ReadDouble()
 
