@@ -155,7 +155,6 @@ Partial Module MergeMain
         ' so 3 reps of 8 wells need 96 bytes left in the stream; a layout that is negative or
         ' longer than the remaining file is rejected before ReDim.
         If nReps < 0 OrElse nWells < 0 OrElse count * 4L > br.BaseStream.Length - br.BaseStream.Position Then
-            br.Close()
             Throw New InvalidDataException("The batch file holds an invalid well layout.")
         End If
         Return CInt(count)
